@@ -1,0 +1,66 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblMsgRepKeyfobCl As System.Windows.Forms.Label
+    Friend WithEvents lblMsgRepKeyfobOp As System.Windows.Forms.Label
+    Friend WithEvents lblInputOpKeyfobCl As System.Windows.Forms.Label
+    Friend WithEvents lblInputOpKeyfobOp As System.Windows.Forms.Label
+    Friend WithEvents rtb_AlignFreq As System.Windows.Forms.RichTextBox
+    Friend WithEvents rbGroupAB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbGroupB As System.Windows.Forms.RadioButton
+    Friend WithEvents rbGroupA As System.Windows.Forms.RadioButton
+    Friend WithEvents lblsec2 As System.Windows.Forms.Label
+    Friend WithEvents lblMsgLength As System.Windows.Forms.Label
+    Friend WithEvents rbPS As System.Windows.Forms.RadioButton
+    Friend WithEvents gbVoiceMessages As System.Windows.Forms.GroupBox
+    Friend WithEvents lblVMKeyfobCl As System.Windows.Forms.Label
+    Friend WithEvents lblVMKeyfobOp As System.Windows.Forms.Label
+    Friend WithEvents rtbClosed_Time1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbOpen_Time1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbMsgInp_1_Cl_Rec As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbMsgInp_1_Op_Rec As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblVMClosed As System.Windows.Forms.Label
+    Friend WithEvents lblVMOpen As System.Windows.Forms.Label
+    Friend WithEvents cmdRecordClosed1 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayClosed1 As System.Windows.Forms.Button
+    Friend WithEvents cmdRecordOpen1 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayOpen1 As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents lblVMAssist As System.Windows.Forms.Label
+    Friend WithEvents lblVMReset As System.Windows.Forms.Label
+    Friend WithEvents pnlANIOpen As System.Windows.Forms.Panel
+    Friend WithEvents pnlANIClosed As System.Windows.Forms.Panel
+    Friend WithEvents pnlVoiceMsgClose As System.Windows.Forms.Panel
+    Friend WithEvents pnlMsgRepOpen As System.Windows.Forms.Panel
+    Friend WithEvents pnlMsgRepClose As System.Windows.Forms.Panel
+    Friend WithEvents pnlInOPClosed As System.Windows.Forms.Panel
+    Friend WithEvents pnlInOPOpen As System.Windows.Forms.Panel
+    Friend WithEvents pnlVoiceMsgOpen As System.Windows.Forms.Panel
+    Friend WithEvents rtbMsgLoc12Rec As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb_Loc_Time12 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents cmdRecLoc12 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayLoc12 As System.Windows.Forms.Button
+    Friend WithEvents rtbMsgLoc13Rec As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb_Loc_Time13 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents cmdRecLoc13 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayLoc13 As System.Windows.Forms.Button
+    Friend WithEvents rtbMsgLoc14Rec As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb_Loc_Time14 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents cmdRecLoc14 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayLoc14 As System.Windows.Forms.Button
+    Friend WithEvents rtbMsgLoc15Rec As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb_Loc_Time15 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents cmdRecLoc15 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayLoc15 As System.Windows.Forms.Button
+    Friend WithEvents rtbMsgLocCCRec As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb_Loc_TimeCC As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cmdRecCleared As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayCleared As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbAlertToneLow As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAlertToneHigh As System.Windows.Forms.RadioButton
+    Friend WithEvents gbAlertTonePwr As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlAlertTonePwr As System.Windows.Forms.Panel
+    Friend WithEvents rbAlertToneLowPwr As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAlertToneHighPwr As System.Windows.Forms.RadioButton
+    Friend WithEvents DebugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents gbDebug As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbMain_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbFreq_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkWidebandINPUT_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblTblFreq_2 As System.Windows.Forms.Label
+    Friend WithEvents lblTX_Freq_2 As System.Windows.Forms.Label
+    Friend WithEvents lblQC_2 As System.Windows.Forms.Label
+    Friend WithEvents cmbTxFrqTable1_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbTxScc1_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents chkQCEncodePol1_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblHz_2 As System.Windows.Forms.Label
+    Friend WithEvents rtbTxFreq1_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents pnlAlertTone_2 As System.Windows.Forms.Panel
+    Friend WithEvents rbAlertToneLow_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbAlertToneHigh_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents chkTXAlertTone1_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdPlayClosed1_2 As System.Windows.Forms.Button
+    Friend WithEvents cmdRecordClosed1_2 As System.Windows.Forms.Button
+    Friend WithEvents gbMessageRepeat_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlMsgRepOpen_2 As System.Windows.Forms.Panel
+    Friend WithEvents cmbRepeatPhraseOP1_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblMsgRepReset_2 As System.Windows.Forms.Label
+    Friend WithEvents pnlMsgRepClose_2 As System.Windows.Forms.Panel
+    Friend WithEvents lblMsgRepAssist_2 As System.Windows.Forms.Label
+    Friend WithEvents cmbRepeatPhraseCL1_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbRepeatMsgCL1_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbTimeBetweenMsgCL1_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTimeBetnTxs_2 As System.Windows.Forms.Label
+    Friend WithEvents lblRepMsgOnTx_2 As System.Windows.Forms.Label
+    Friend WithEvents lblNumMsgTxs_2 As System.Windows.Forms.Label
+    Friend WithEvents gbVoiceMessages_2 As System.Windows.Forms.GroupBox
+    Friend WithEvents tlpVoiceMessages As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmdRecordOpen1_2 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlayOpen1_2 As System.Windows.Forms.Button
+    Friend WithEvents cmdRecPwrFail_2 As System.Windows.Forms.Button
+    Friend WithEvents rtb_PwrFail_Time_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmdPlayPwrFail_2 As System.Windows.Forms.Button
+    Friend WithEvents cmdRecLoBat_2 As System.Windows.Forms.Button
+    Friend WithEvents lblPowerFail_2 As System.Windows.Forms.Label
+    Friend WithEvents rtb_LoBat_Time_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmdPlayLoBat_2 As System.Windows.Forms.Button
+    Friend WithEvents lbl_LoBat_Time_2 As System.Windows.Forms.Label
+    Friend WithEvents lblVM_MaxRecTime As System.Windows.Forms.Label
+    Friend WithEvents lblVMReset_2 As System.Windows.Forms.Label
+    Friend WithEvents lblVMAssist_2 As System.Windows.Forms.Label
+    Friend WithEvents rtbOpen_Time1_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbClosed_Time1_2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents chkPressNHoldRes_2 As System.Windows.Forms.CheckBox
+
+End Class
