@@ -345,6 +345,7 @@ Module Structures
 #End Region
 
 #Region "freqToStr"
+    <System.Runtime.CompilerServices.Extension()>
     Public Function freqToStr(ByVal inFreq As Long) As String
 
         Dim temp As Double

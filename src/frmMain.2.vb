@@ -8,7 +8,6 @@ Partial Public Class frmMain
     Private WithEvents printButton As System.Windows.Forms.Button
     Private WithEvents DialogsPrintDocument As System.Drawing.Printing.PrintDocument
 
-    Private Const WM_DEVICECHANGED As Integer = &H219
 
     ''' <summary>
     ''' On a device-change message, a wParam of 7 is ignored. Any other value closes and reopens the

@@ -356,7 +356,6 @@ Partial Class frmMain
         Me.DataGridView1.RowsDefaultCellStyle = DataGridViewCellStyle4
         Me.DataGridView1.RowTemplate.DefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DataGridView1.RowTemplate.Height = 33
-        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullColumnSelect
         Me.DataGridView1.ShowCellToolTips = False
         Me.DataGridView1.Size = New System.Drawing.Size(WM_DEVICECHANGED, 396)
         Me.DataGridView1.TabIndex = 8
@@ -411,6 +410,7 @@ Partial Class frmMain
         Me.col_Pwr_Opt.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.col_Pwr_Opt.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.col_Pwr_Opt.Width = 75
+        Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullColumnSelect
         '
         'gbMain
         '

@@ -15,7 +15,7 @@ Partial Public Class frmMain
     ''' </summary>
     Sub Init_ID_table()
 
-        With IDCodeTable
+        With RadioData.IDCodeTable
             ' IDDelay counts tenths of a second, so 10 adds a one second gap and 25 would add 2.5
             ' seconds.
             .IDDelay = 10 '1 extra sec between ID codes for simpilfy synchronization when 2 radios IDing to each other (10 = 1 sec)
@@ -50,6 +50,7 @@ Partial Public Class frmMain
     Sub Init_QCTable()
         ' ReDim QCTable(156) makes indexes 0 to 156, but only 0 to 155 are filled here, so index
         ' 156 stays Nothing.
+        Dim QCTable As String()
         ReDim QCTable(156)
         QCTable(0) = "0:      None()"
         QCTable(1) = "1:      QC 67"
@@ -209,6 +210,7 @@ Partial Public Class frmMain
         QCTable(153) = "DQC 734"
         QCTable(154) = "DQC 743"
         QCTable(155) = "DQC 754"
+        RadioData.QCTable = QCTable
     End Sub
 
 
@@ -251,6 +253,7 @@ Partial Public Class frmMain
         '151.940 MURS 3 - NFM
         '154.570 MURS 4 - NFM
         '154.600 MURS 5 - NFM (Input)
+        Dim BWTable As Byte(), FreqTable As Single()
         ReDim BWTable(N_Table_Freqs)
         ' ReDim without Preserve discards earlier contents, so calling this again after the flags
         ' change leaves no frequencies from the previous model. Both arrays run from 0 to
@@ -517,6 +520,8 @@ Partial Public Class frmMain
 
             End If
         End If
+        RadioData.BWTable = BWTable
+        RadioData.FreqTable = FreqTable
 
     End Sub
 

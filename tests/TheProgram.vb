@@ -1,0 +1,70 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once per test run as its own start does (My.Application.Run, which makes the
+''' frmMain default instance the main form), on a thread of its own with its message loop, and lets
+''' a test act there and answer the dialogs a job opens.
+''' </summary>
+Public Module TheProgram
+
+    Private main As frmMain
+
+    Public Function Program() As frmMain
+        If main Is Nothing Then
+            Dim ui As New Thread(Sub() OBVORIA.My.MyProject.Application.Run(New String() {}))
+            ui.SetApartmentState(ApartmentState.STA)
+            ui.IsBackground = True
+            ui.Start()
+            WaitFor(Function() Application.OpenForms("frmMain") IsNot Nothing)
+            main = CType(Application.OpenForms("frmMain"), frmMain)
+            WaitFor(Function() OnUi(Function() main.Label1.Text = "Connected"))
+        End If
+        Return main
+    End Function
+
+    ''' <summary>Runs the action on the program's thread and waits for it.</summary>
+    Public Sub OnUi(ByVal action As Action)
+        main.Invoke(action)
+    End Sub
+
+    Public Function OnUi(Of T)(ByVal f As Func(Of T)) As T
+        Return CType(main.Invoke(f), T)
+    End Function
+
+    ''' <summary>Starts the action on the program's thread, for one that opens a modal dialog.</summary>
+    Public Sub Begin(ByVal action As Action)
+        main.BeginInvoke(action)
+    End Sub
+
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20)
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > until Then Throw New TimeoutException("the program did not get there in time")
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>Waits for an open form other than frmMain whose title contains the text.</summary>
+    Public Function Dialog(ByVal title As String) As Form
+        Dim found As Form = Nothing
+        WaitFor(Function()
+                    found = OnUi(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot main AndAlso f.Visible AndAlso f.Text.Contains(title)))
+                    Return found IsNot Nothing
+                End Function)
+        Return found
+    End Function
+
+    ''' <summary>Clicks the button with that text on the dialog with that title.</summary>
+    Public Sub Answer(ByVal title As String, Optional ByVal button As String = "OK")
+        Dim form As Form = Dialog(title)
+        OnUi(Sub() Buttons(form).First(Function(b) b.Text.Replace("&", "") = button).PerformClick())
+        WaitFor(Function() OnUi(Function() Not form.Visible))
+    End Sub
+
+    Private Function Buttons(ByVal parent As Control) As IEnumerable(Of Button)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is Button, {CType(c, Button)}, Buttons(c)))
+    End Function
+
+End Module
