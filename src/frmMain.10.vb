@@ -9,7 +9,7 @@ Imports OBVORIA.Codeplug
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub PTuneRadioToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub PTuneRadioToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PTuneRadioToolStripMenuItem.Click
         Me.Refresh()
         ' A checked menu item means the alignment screen is open, so this branch leaves it. The
         ' Else branch opens it.
@@ -183,7 +183,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub SetAddrBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SetAddrBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetAddrBtn.Click
         ' This command is written with no read afterwards.
         usboutBuf(0) = &HFD
         usboutBuf(1) = &HC3
@@ -191,14 +191,14 @@ Partial Public Class frmMain
         DoUSBWrite()
     End Sub
 
-    Private Sub ReadFlashBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadFlashBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadFlashBtn.Click
         ' Each flash command is a single-byte write followed by a read of the reply.
         usboutBuf(0) = &HFF
         DoUSBWrite()
         DoUSBRead()
     End Sub
 
-    Private Sub WriteFlashBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WriteFlashBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WriteFlashBtn.Click
         usboutBuf(0) = &HFE
         DoUSBWrite()
         DoUSBRead()
@@ -298,11 +298,11 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmbTxFrqTable1_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTable1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxFrqTable1.Enter
         freqset = cmbTxFrqTable1.SelectedIndex
     End Sub
 
-    Private Sub cmbTxFrqTable1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTable1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTxFrqTable1.SelectedIndexChanged
 
         ' Changes made while the form is being filled from radio data are ignored.
         If Loading Then Exit Sub
@@ -327,7 +327,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmbTxFrqTable1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTable1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxFrqTable1.Leave
         freqset = cmbTxFrqTable1.SelectedIndex
     End Sub
 
@@ -366,12 +366,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmbTxFrqTable1_3_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTable1_3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxFrqTable1_3.Enter
         ' Only a real selection is stored, so a cleared combo cannot overwrite freqset_3 with -1.
         If cmbTxFrqTable1_3.SelectedIndex >= 0 Then freqset_3 = cmbTxFrqTable1_3.SelectedIndex
     End Sub
 
-    Private Sub cmbTxFrqTable1_3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTable1_3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTxFrqTable1_3.SelectedIndexChanged
         If Loading = False Then
             If cmbTxFrqTable1_3.SelectedIndex = 0 Then
                 If MURS Or LiteProg Or CAN_GMRS Then
@@ -395,7 +395,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmbTxFrqTable1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTable1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxFrqTable1_3.Leave
         If cmbTxFrqTable1_3.SelectedIndex < 0 Then 'This happens when the reset button is pushed.
             Exit Sub
         Else
@@ -403,11 +403,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmbTxFrqTablePwr_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTablePwr_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxFrqTablePwr.Enter
         freqset = cmbTxFrqTablePwr.SelectedIndex
     End Sub
 
-    Private Sub cmbTxFrqTablePwr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTablePwr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTxFrqTablePwr.SelectedIndexChanged
 
         ' Unlike the other table combos, this handler has no Loading check, so it also runs during
         ' form loading.
@@ -427,7 +427,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmbTxFrqTablePwr_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxFrqTablePwr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxFrqTablePwr.Leave
         freqset = cmbTxFrqTablePwr.SelectedIndex
     End Sub
 

@@ -215,7 +215,7 @@ Partial Public Class frmMain
 #Region "Tx Freq Test 3"
 
     ' Test Freq 3
-    Private Sub rtbTxFreq1_3_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rtbTxFreq1_3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbTxFreq1_3.Enter
 
         If MURS Or LiteProg Or CAN_GMRS Then Exit Sub
         If CAN Or BC Then
@@ -223,14 +223,14 @@ Partial Public Class frmMain
             cmbTxFrqTable1_3.SelectedIndex = 0
             sender.Text = OldValue
             sender.Select(0, sender.Text.Length)
-            chkWidebandINPUT_2.Enabled = True
+            chkWidebandINPUT_3.Enabled = True
 
         Else
             OldValue = sender.Text
             cmbTxFrqTable1_3.SelectedIndex = 0
             sender.Text = OldValue
             sender.Select(0, sender.Text.Length)
-            chkWidebandINPUT_2.Enabled = False
+            chkWidebandINPUT_3.Enabled = False
         End If
     End Sub
 

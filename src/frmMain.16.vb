@@ -7,7 +7,7 @@ Imports OBVORIA.Common_Globals
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub rtbTxFreq1_3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbTxFreq1_3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTxFreq1_3.KeyPress
         ' In these modes the keys are passed through unfiltered and unchecked.
         If MURS Or LiteProg Or CAN_GMRS Then Exit Sub
         'if a space is entered convert to a null (ignore)
@@ -39,7 +39,7 @@ Partial Public Class frmMain
             e.KeyChar = Chr(0)
         End If
     End Sub
-    Private Sub rtbTxFreq1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rtbTxFreq1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbTxFreq1_3.Leave
         If MURS Or LiteProg Or CAN_GMRS Then Exit Sub
         'Reformat value
         cmbTxFrqTable1_3.SelectedIndex = 0

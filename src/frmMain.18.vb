@@ -13,7 +13,7 @@ Partial Public Class frmMain
             'use selected frequency table entry for power channel
             RadioData.ChanStruct(4, 0) = 0
             RadioData.ChanStruct(4, 1) = cmbTxFrqTablePwr.SelectedIndex
-        ElseIf chkWidebandINPUT.Checked Then
+        ElseIf chkWidebandPWR.Checked Then
             'calculate wideband encoded frequency for power channel
             RadioData.ChanStruct(4, 0) = (Fix(strToFreq(rtbTxFreqPwr.Text) / 256) And 255) + 128
             RadioData.ChanStruct(4, 1) = strToFreq(rtbTxFreqPwr.Text) And 255
@@ -46,7 +46,7 @@ Partial Public Class frmMain
         ' The low alert tone bit is only written for firmware 32.13 or later. On older firmware it
         ' stays clear.
         If fwrev >= 32.13 Then
-            If rbAlertToneLow.Checked = True Then RadioData.ChanStruct(4, 2) = RadioData.ChanStruct(4, 2) Or &H8 ' alert tone low (selects 1650 only)
+            If rbAlertToneLowPwr.Checked = True Then RadioData.ChanStruct(4, 2) = RadioData.ChanStruct(4, 2) Or &H8 ' alert tone low (selects 1650 only)
         End If
         If chkQCEncodePolPwr.Checked = True Then RadioData.ChanStruct(4, 2) = RadioData.ChanStruct(4, 2) Or &H40 ' QC encode polarity
 

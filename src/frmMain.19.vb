@@ -417,7 +417,7 @@ ErrHand:    ''An unknown error has occurred
     ''' <summary>
     ''' Command &amp;H62 with byte 1 set to 1 turns feed-through on and 0 turns it off.
     ''' </summary>
-    Private Sub cbFeedThrough_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbFeedThrough_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFeedThrough.CheckedChanged
         If chkFeedThrough.Checked Then
             chkFeedThrough.Text = "Feed Through On"
             usboutBuf(0) = &H62
@@ -584,7 +584,7 @@ ErrHand:    ''An unknown error has occurred
         rtb_AlignFreq.Text = freqToStr(RadioData.ReadOnlys.ALGNFREQ)
         rtb_AlignFreq.SelectionAlignment = HorizontalAlignment.Center
     End Sub
-    Private Sub rbAlignNarQCDev_Checked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbAlignNarQCDev_Checked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbAlignNarQCDev.CheckedChanged
         txtAlignFreq.Text = freqToStr(RadioData.ReadOnlys.ALGNFREQ)
         rtb_AlignFreq.Text = freqToStr(RadioData.ReadOnlys.ALGNFREQ)
         rtb_AlignFreq.SelectionAlignment = HorizontalAlignment.Center

@@ -55,7 +55,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         FlashDone = True
         MsgBox("USB Error. Unplug USB cable, and disconnect the power. Then click OK", vbOKOnly, "USB Error")
 

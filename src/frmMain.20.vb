@@ -3,7 +3,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "Button Click Events"
-    Private Sub rbAdj_N_Voice_Dev_Checked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbAdj_N_Voice_Dev_Checked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbAdj_N_Voice_Dev.CheckedChanged
 
         txtAlignFreq.Text = RadioData.ReadOnlys.ALGNFREQ.freqToStr()
         rtb_AlignFreq.Text = RadioData.ReadOnlys.ALGNFREQ.freqToStr()
@@ -31,7 +31,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub ProgramIDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ProgramIDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramIDToolStripMenuItem.Click
 
         Dim DLFW As Date
         Me.Refresh()
@@ -109,7 +109,7 @@ Partial Public Class frmMain
 
 #Region "Combo Box Events"
 
-    Private Sub cmbTxScc1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxScc1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxScc1.SelectedIndexChanged
 
         ' The polarity box only applies above index 51. Lower choices also clear it so no checked
         ' state is left behind.
@@ -122,7 +122,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub cmbTxSccPwr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTxSccPwr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxSccPwr.SelectedIndexChanged
         ' Same rule as input 1: above index 51 enables polarity, otherwise it is cleared and
         ' disabled.
         If (cmbTxSccPwr.SelectedIndex > 51) Then
@@ -323,7 +323,7 @@ Partial Public Class frmMain
 
 #Region "OK Button Click Events"
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim inputindex As Byte
 
         inputindex = ChanIndex - 1
@@ -474,7 +474,7 @@ Partial Public Class frmMain
 
 #Region "Cancel Button Click Events"
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
 
         If ExpandedModel Then
             gbMain_2.Visible = True

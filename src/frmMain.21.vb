@@ -522,7 +522,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmbTimeBetweenMsgOP1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbTimeBetweenMsgOP1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTimeBetweenMsgOP1.SelectedIndexChanged
         ' Index 0 disables both playing and recording the open message.
         If cmbTimeBetweenMsgOP1.SelectedIndex = 0 Then
             cmdPlayOpen1.Enabled = False
@@ -533,7 +533,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub cmbTimeBetweenMsgCL1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbTimeBetweenMsgCL1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTimeBetweenMsgCL1.SelectedIndexChanged
         ' Index 0 disables both playing and recording the closed message.
         If cmbTimeBetweenMsgCL1.SelectedIndex = 0 Then
             cmdPlayClosed1.Enabled = False

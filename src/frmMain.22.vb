@@ -102,7 +102,7 @@ Partial Public Class frmMain
     End Sub
 
     '--- Enters respective Edit forms ---
-    Private Sub DTMFSelcallMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DTMFSelcallMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelcallMenuItem.Click
         Me.Refresh()
         ' ChanIndex 7 marks the Selcall/DTMF editor as active instead of a channel 1 to 4.
         ChanIndex = 7
@@ -187,12 +187,12 @@ Partial Public Class frmMain
 
 
     'ENTER
-    Private Sub rtbMsgDlyTX_2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rtbMsgDlyTX_2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtbMsgDlyTX_2.Enter
         OldValue = rtbMsgDlyTX_2.Text
     End Sub
 
     'KEY PRESS
-    Private Sub rtbMsgDlyTX_2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbMsgDlyTX_2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbMsgDlyTX_2.KeyPress
         If InStr("0123456789.", e.KeyChar) > 0 Then
         ElseIf e.KeyChar = vbBack Then
 
@@ -218,7 +218,7 @@ Partial Public Class frmMain
     End Sub
 
     'LEAVE
-    Private Sub rtbMsgDlyTX_2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rtbMsgDlyTX_2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtbMsgDlyTX_2.Leave
         Dim InRange As Boolean = CompareMinMax(rtbMsgDlyTX_2)
         If InRange = True Then
             If rbPS1s.Checked = True Then
@@ -439,13 +439,13 @@ Partial Public Class frmMain
     End Sub
 
     'ENTER
-    Private Sub rtbDTMF_1cl_2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rtbDTMF_1cl_2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtbDTMF_1cl_2.Enter
         OldValue = rtbDTMF_1cl_2.Text
         rtbDTMF_1cl_2.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
     'KEY PRESS
-    Private Sub rtbDTMF_1cl_2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbDTMF_1cl_2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbDTMF_1cl_2.KeyPress
         If InStr("0123456789*#ABCD", e.KeyChar) > 0 Then
         ElseIf (e.KeyChar >= Chr(97) And e.KeyChar <= Chr(100)) Then 'make it upper case
             e.KeyChar = UCase(e.KeyChar)
@@ -464,13 +464,13 @@ Partial Public Class frmMain
     End Sub
 
     'ENTER
-    Private Sub rtbDTMF_ESC_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rtbDTMF_ESC_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtbDTMF_ESC.Enter
         OldValue = rtbDTMF_ESC.Text
         rtbDTMF_ESC.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
     'KEY PRESS
-    Private Sub rtbDTMF_ESC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbDTMF_ESC_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbDTMF_ESC.KeyPress
         If InStr("0123456789*#ABCD", e.KeyChar) > 0 Then
         ElseIf (e.KeyChar >= Chr(97) And e.KeyChar <= Chr(100)) Then 'make it upper case
             e.KeyChar = UCase(e.KeyChar)

@@ -26,13 +26,13 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub rtbSelcall_1cl_2_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rtbSelcall_1cl_2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbSelcall_1cl_2.Enter
         ' Saved here so Esc can restore the text from before editing began.
         OldValue = rtbSelcall_1cl_2.Text
         rtbSelcall_1cl_2.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
-    Private Sub rtbSelcall_1cl_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbSelcall_1cl_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbSelcall_1cl_2.KeyPress
         If InStr("0123456789", e.KeyChar) > 0 Then
             'save the digit
         ElseIf e.KeyChar = vbBack Then
@@ -52,12 +52,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub rtbSelcall_ESC_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rtbSelcall_ESC_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbSelcall_ESC.Enter
         ' Saved here so Esc can restore the text from before editing began.
         OldValue = rtbSelcall_ESC.Text
         rtbSelcall_ESC.SelectionAlignment = HorizontalAlignment.Center
     End Sub
-    Private Sub rtbSelcall_ESC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbSelcall_ESC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbSelcall_ESC.KeyPress
         If InStr("0123456789", e.KeyChar) > 0 Then
             'save the digit
         ElseIf e.KeyChar = vbBack Then
@@ -160,11 +160,11 @@ Partial Public Class frmMain
         EnableMenus()
     End Sub
 
-    Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub chkPressNHoldRes_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub chkPressNHoldRes_Click(sender As System.Object, e As System.EventArgs) Handles chkPressNHoldRes.Click
         Dim Response As Integer
 
         If chkPressNHoldRes.Checked Then
@@ -374,7 +374,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub chkTXAlertTone1_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub chkTXAlertTone1_Click(sender As System.Object, e As System.EventArgs) Handles chkTXAlertTone1.Click
         Dim cIndex As Byte
 
         cIndex = ChanIndex - 1
@@ -416,7 +416,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub chkTXAlertTonePwr_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub chkTXAlertTonePwr_Click(sender As System.Object, e As System.EventArgs) Handles chkTXAlertTonePwr.Click
         Dim cIndex As Byte
 
         cIndex = ChanIndex - 1
@@ -658,7 +658,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub rbDTMF1_2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rbDTMF1_2_Click(sender As System.Object, e As System.EventArgs) Handles rbDTMF1_2.Click
         ' Exactly one of the none, Selcall and DTMF panels is visible. The matching entry box gets
         ' focus.
         pnlANINone1_2.Visible = False
@@ -667,30 +667,30 @@ Partial Public Class frmMain
         rtbDTMF_1cl_2.Focus()
     End Sub
 
-    Private Sub rbSelcall1_2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rbSelcall1_2_Click(sender As System.Object, e As System.EventArgs) Handles rbSelcall1_2.Click
         pnlANINone1_2.Visible = False
         pnllSelcall_1cl_2.Visible = True
         pnlDTMF_1cl_2.Visible = False
         rtbSelcall_1cl_2.Focus()
     End Sub
-    Private Sub rbANINone1_2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rbANINone1_2_Click(sender As System.Object, e As System.EventArgs) Handles rbANINone1_2.Click
         pnlANINone1_2.Visible = True
         pnllSelcall_1cl_2.Visible = False
         pnlDTMF_1cl_2.Visible = False
     End Sub
-    Private Sub rbDTMF_ESC_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rbDTMF_ESC_Click(sender As System.Object, e As System.EventArgs) Handles rbDTMF_ESC.Click
         pnlANINoneESC.Visible = False
         pnllSelcall_ESC.Visible = False
         pnlDTMF_ESC.Visible = True
         rtbDTMF_ESC.Focus()
     End Sub
-    Private Sub rbSelcall_ESC_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rbSelcall_ESC_Click(sender As System.Object, e As System.EventArgs) Handles rbSelcall_ESC.Click
         pnlANINoneESC.Visible = False
         pnllSelcall_ESC.Visible = True
         pnlDTMF_ESC.Visible = False
         rtbSelcall_ESC.Focus()
     End Sub
-    Private Sub rbANINoneESC_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rbANINoneESC_Click(sender As System.Object, e As System.EventArgs) Handles rbANINoneESC.Click
         pnlANINoneESC.Visible = True
         pnllSelcall_ESC.Visible = False
         pnlDTMF_ESC.Visible = False

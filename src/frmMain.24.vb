@@ -190,7 +190,7 @@ Partial Public Class frmMain
         cmbDebounceTimeCl1.Enabled = True
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Dim ret As Boolean
 
         ' ExpandedModel is checked before RQAmodel, so it wins if both are set.

@@ -52,7 +52,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub mfilePrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mfilePrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mfilePrintPreview.Click
         Dim result As Boolean
 
 
@@ -369,7 +369,7 @@ Partial Public Class frmMain
         gbDebug.Visible = True
     End Sub
 
-    Private Sub chkEscalateEn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkEscalateEn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEscalateEn.CheckedChanged
         ' The second channel group and the panel follow the checkbox together.
         If sender.checked Then
             gbEscalateChannel.Enabled = True
@@ -380,7 +380,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmbEscMsgOn_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbEscMsgOn_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbEscMsgOn.SelectedIndexChanged
         ' Index 0 turns escalation off completely and unchecks its enable box, so none of the
         ' escalation settings stay active.
         If sender.SelectedIndex = 0 Then

@@ -420,7 +420,7 @@ Partial Public Class frmMain
     ''' flipped here by hand. If CheckOnClick were also set, one click would flip it twice and the
     ''' branches would run against the wrong state.
     ''' </summary>
-    Private Sub TerminalModeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TerminalModeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TerminalModeToolStripMenuItem.Click
         ' Refresh invalidates and synchronously repaints the form and its children before the
         ' panels and menus change.
         Me.Refresh()
@@ -484,7 +484,7 @@ Partial Public Class frmMain
     ''' This item is disabled while terminal mode is on, and a disabled ToolStripItem raises no
     ''' Click. A read therefore starts only outside terminal mode.
     ''' </summary>
-    Private Sub ReadRadioToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ReadRadioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReadRadioToolStripMenuItem.Click
         ' Refresh repaints the form and its children synchronously before ReadRadio is called.
         Me.Refresh()
 

@@ -4,8 +4,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Starts the program once per test run as its own start does (My.Application.Run, which makes the
-''' frmMain default instance the main form), on a thread of its own with its message loop, and lets
-''' a test act there and answer the dialogs a job opens.
+''' frmMain default instance the main form), on a thread of its own with its message loop, again
+''' once it has been quit, and lets a test act there and answer the dialogs a job opens.
 ''' </summary>
 Public Module TheProgram
 
@@ -13,12 +13,22 @@ Public Module TheProgram
 
     Public Function Program() As frmMain
         If main Is Nothing Then
-            Dim ui As New Thread(Sub() OBVORIA.My.MyProject.Application.Run(New String() {}))
+            ' One thread for every start: under Mono, posts to a thread go to the first one's loop.
+            Dim ui As New Thread(Sub()
+                                     Do
+                                         OBVORIA.My.MyProject.Application.Run(New String() {})
+                                     Loop
+                                 End Sub)
             ui.SetApartmentState(ApartmentState.STA)
             ui.IsBackground = True
             ui.Start()
-            WaitFor(Function() Application.OpenForms("frmMain") IsNot Nothing)
-            main = CType(Application.OpenForms("frmMain"), frmMain)
+        End If
+        If main Is Nothing OrElse main.IsDisposed Then
+            Dim quit As frmMain = main
+            WaitFor(Function()
+                        main = CType(Application.OpenForms("frmMain"), frmMain)
+                        Return main IsNot Nothing AndAlso main IsNot quit AndAlso main.IsHandleCreated
+                    End Function)
             WaitFor(Function() OnUi(Function() main.Label1.Text = "Connected"))
         End If
         Return main
