@@ -77,4 +77,12 @@ Public Module TheProgram
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is Button, {CType(c, Button)}, Buttons(c)))
     End Function
 
+    ''' <summary>Radio > Read Radio, answering the box the standard model shows after it.</summary>
+    Public Sub ReadTheRadio()
+        Dim main As frmMain = Program()
+        Begin(Sub() main.ReadRadioToolStripMenuItem.PerformClick())
+        If Environment.GetEnvironmentVariable("OBVORIA_RADIO") Is Nothing Then Answer("Message Configuration")
+        WaitFor(Function() OnUi(Function() main.gbMain.Visible OrElse main.gbMain_2.Visible))
+    End Sub
+
 End Module
