@@ -1,3 +1,4 @@
+<Collection("program")>
 Public Class MenuTests
 
     <Fact>

@@ -1,15 +1,53 @@
+<Collection("program")>
 Public Class RadioTests
 
     <Fact>
     Public Sub ReadRadioShowsTheStandardRadio()
         Dim main As frmMain = Program()
         ReadTheRadio()
-        Assert.Equal("WAREHOUSE 7 NORTH GATE", OnUi(Function() main.rtbCustID.Text))
+        Assert.True(OnUi(Function() main.gbMain.Visible))
+        Assert.Contains("RQT", OnUi(Function() main.lblModel.Text))
         Assert.Equal("151.8200", OnUi(Function() CStr(main.DataGridView1.Rows(0).Cells(1).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub EditedSettingsAreProgrammedIntoTheRadio()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        OnUi(Sub() main.rtbCustID.Text = "DOCK 4")
+        OpenEditor(0)
+        OnUi(Sub()
+                 main.cmbTxFrqTable1.SelectedIndex = 0
+                 main.rtbTxFreq1.Text = "152.5000"
+                 main.OK_Button.PerformClick()
+             End Sub)
+        Assert.Equal("152.5000", OnUi(Function() CStr(main.DataGridView1.Rows(0).Cells(0).Value)))
+        ProgramTheRadio()
+        OnUi(Sub() main.rtbCustID.Text = "")
+        ReadTheRadio()
+        Assert.Equal("DOCK 4", OnUi(Function() main.rtbCustID.Text))
+        Assert.Equal("152.5000", OnUi(Function() CStr(main.DataGridView1.Rows(0).Cells(0).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub CancelInTheEditorKeepsTheOldValue()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        Dim before As String = OnUi(Function() CStr(main.DataGridView1.Rows(0).Cells(1).Value))
+        OpenEditor(1)
+        OnUi(Sub()
+                 main.cmbTxFrqTable1.SelectedIndex = 0
+                 main.rtbTxFreq1.Text = "160.0000"
+                 main.Cancel_Button.PerformClick()
+             End Sub)
+        Assert.Equal(before, OnUi(Function() CStr(main.DataGridView1.Rows(0).Cells(1).Value)))
+        Assert.True(OnUi(Function() main.MenuStrip1.Visible))
     End Sub
 
 End Class
 
+
+<Collection("program")>
 <Trait("Radio", "Expanded")>
 Public Class ExpandedRadioTests
 

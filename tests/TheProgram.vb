@@ -1,7 +1,5 @@
 Imports System.Threading
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Starts the program once per test run as its own start does (My.Application.Run, which makes the
 ''' frmMain default instance the main form), on a thread of its own with its message loop, again
@@ -10,15 +8,17 @@ Imports System.Threading
 Public Module TheProgram
 
     Private main As frmMain
+    Private ui As Thread
+    Private stopping As Boolean
 
     Public Function Program() As frmMain
         If main Is Nothing Then
             ' One thread for every start: under Mono, posts to a thread go to the first one's loop.
-            Dim ui As New Thread(Sub()
-                                     Do
-                                         OBVORIA.My.MyProject.Application.Run(New String() {})
-                                     Loop
-                                 End Sub)
+            ui = New Thread(Sub()
+                                Do
+                                    OBVORIA.My.MyProject.Application.Run(New String() {})
+                                Loop Until stopping
+                            End Sub)
             ui.SetApartmentState(ApartmentState.STA)
             ui.IsBackground = True
             ui.Start()
@@ -33,6 +33,14 @@ Public Module TheProgram
         End If
         Return main
     End Function
+
+    ''' <summary>Ends the program, so that no window is left when the runner exits.</summary>
+    Public Sub Quit()
+        If main Is Nothing Then Return
+        stopping = True
+        If Not main.IsDisposed Then OnUi(Sub() main.Close())
+        ui.Join(10000)
+    End Sub
 
     ''' <summary>Runs the action on the program's thread and waits for it.</summary>
     Public Sub OnUi(ByVal action As Action)
@@ -85,4 +93,33 @@ Public Module TheProgram
         WaitFor(Function() OnUi(Function() main.gbMain.Visible OrElse main.gbMain_2.Visible))
     End Sub
 
+    ''' <summary>Double-clicks the grid's column, as a user opens an input's or the power editor.</summary>
+    Public Sub OpenEditor(ByVal column As Integer)
+        Dim main As frmMain = Program()
+        OnUi(Sub()
+                 main.DataGridView1.CurrentCell = main.DataGridView1.Rows(0).Cells(column)
+                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.DataGridView1, {EventArgs.Empty})
+             End Sub)
+    End Sub
+
+    ''' <summary>Radio > Program Radio, waiting until it is done.</summary>
+    Public Sub ProgramTheRadio()
+        Dim main As frmMain = Program()
+        OnUi(Sub() main.ProgramRadioToolStripMenuItem.PerformClick())
+    End Sub
+
 End Module
+
+<CollectionDefinition("program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramShutdown)
+End Class
+
+''' <summary>Quits the program after the last test.</summary>
+Public Class ProgramShutdown
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Quit()
+    End Sub
+End Class
