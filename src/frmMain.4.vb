@@ -62,7 +62,7 @@ Partial Public Class frmMain
 
 
         ' Alt+Shift+F12 runs UpgradeJM60 only while Label1 shows Connected. F1 and Ctrl+C work in
-        ' any state.
+        ' any state. Ctrl+C tests KeyCode: under Mono KeyValue carries the modifier bits too.
         If (Label1.Text = "Connected" And (e.Alt = True And e.KeyValue = Keys.F12 And e.Shift = True)) Then
             Me.Refresh()
             UpgradeJM60()
@@ -70,7 +70,7 @@ Partial Public Class frmMain
         ElseIf (e.KeyValue = Keys.F1) Then
             OpenHelpFile()
             Return
-        ElseIf (e.Control = True) And (e.KeyValue = Keys.C) Then
+        ElseIf (e.Control = True) And (e.KeyCode = Keys.C) Then
             Me.Refresh()
             SaveTextRDF()
             Return

@@ -77,12 +77,19 @@ Public Module TheProgram
     ''' <summary>Clicks the button with that text on the dialog with that title.</summary>
     Public Sub Answer(ByVal title As String, Optional ByVal button As String = "OK")
         Dim form As Form = Dialog(title)
-        OnUi(Sub() Buttons(form).First(Function(b) b.Text.Replace("&", "") = button).PerformClick())
+        OnUi(Sub() All(form).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick())
         WaitFor(Function() OnUi(Function() Not form.Visible))
     End Sub
 
-    Private Function Buttons(ByVal parent As Control) As IEnumerable(Of Button)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is Button, {CType(c, Button)}, Buttons(c)))
+    ''' <summary>Types the path into the file dialog with that title and clicks its button.</summary>
+    Public Sub ChooseFile(ByVal title As String, ByVal path As String, ByVal button As String)
+        Dim form As Form = Dialog(title)
+        OnUi(Sub() All(form).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path)
+        Answer(title, button)
+    End Sub
+
+    Private Function All(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Concat({c}))
     End Function
 
     ''' <summary>Radio > Read Radio, answering the box the standard model shows after it.</summary>
