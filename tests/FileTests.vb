@@ -31,7 +31,7 @@ Public Class FileTests
         Begin(Sub() main.SaveFileToolStripMenuItem.PerformClick())
         ChooseFile("Save", rdf, "Save")
         WaitFor(Function() File.Exists(rdf))
-        Begin(Sub() GetType(Form).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.Control Or Keys.C)}))
+        Begin(Sub() Raise(main, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C)))
         ChooseFile("Open", rdf, "Open")
         ChooseFile("Save", txt, "Save")
         WaitFor(Function() File.Exists(txt) AndAlso File.ReadAllText(txt).Contains("3F0"))

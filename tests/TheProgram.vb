@@ -88,6 +88,35 @@ Public Module TheProgram
         Answer(title, button)
     End Sub
 
+    ''' <summary>Types the text into the control, a key press at a time, as a user does.</summary>
+    Public Sub Type(ByVal box As Control, ByVal text As String)
+        OnUi(Sub()
+                 For Each c As Char In text
+                     Dim e As New KeyPressEventArgs(c)
+                     Raise(box, "OnKeyPress", e)
+                     If e.KeyChar <> Chr(0) AndAlso Not e.Handled Then box.Text &= e.KeyChar
+                 Next
+             End Sub)
+    End Sub
+
+    ''' <summary>Reads two bytes of the radio's memory, as hex, through Terminal Mode's read.</summary>
+    Public Function RadioMemory(ByVal address As Integer) As String
+        Dim main As frmMain = Program()
+        OnUi(Sub()
+                 main.TerminalModeToolStripMenuItem.PerformClick()
+                 main.rbReadEE.PerformClick()
+             End Sub)
+        Type(main.rtbTerminal, address.ToString("X4"))
+        Dim shown As String = OnUi(Function() main.rtbTerminal.Text.TrimEnd())
+        OnUi(Sub() main.TerminalModeToolStripMenuItem.PerformClick())
+        Return shown.Substring(shown.Length - 4)
+    End Function
+
+    ''' <summary>Raises the control's event through its protected On method, on the program's thread.</summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
     Private Function All(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Concat({c}))
     End Function
@@ -105,7 +134,7 @@ Public Module TheProgram
         Dim main As frmMain = Program()
         OnUi(Sub()
                  main.DataGridView1.CurrentCell = main.DataGridView1.Rows(0).Cells(column)
-                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.DataGridView1, {EventArgs.Empty})
+                 Raise(main.DataGridView1, "OnDoubleClick", EventArgs.Empty)
              End Sub)
     End Sub
 
