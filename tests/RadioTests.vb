@@ -61,4 +61,15 @@ Public Class ExpandedRadioTests
         Assert.Equal("151.6250", OnUi(Function() main.rtbTxFreq1_2.Text))
     End Sub
 
+    <Fact>
+    Public Sub ExpandedEditsAreProgrammedIntoTheRadio()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        OnUi(Sub() main.cmbTxFrqTable1_3.SelectedIndex = 3)
+        ProgramTheRadio()
+        OnUi(Sub() main.cmbTxFrqTable1_3.SelectedIndex = 1)
+        ReadTheRadio()
+        Assert.Equal(3, OnUi(Function() main.cmbTxFrqTable1_3.SelectedIndex))
+    End Sub
+
 End Class
