@@ -114,8 +114,20 @@ Public Module TheProgram
 
     ''' <summary>Raises the control's event through its protected On method, on the program's thread.</summary>
     Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
     End Sub
+
+    ''' <summary>The commands the radio stand-in receives while the action runs, one hex line each.</summary>
+    Public Function RadioLog(ByVal action As Action) As String()
+        Dim log As String = IO.Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("OBVORIA_RADIO_LOG", log)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("OBVORIA_RADIO_LOG", Nothing)
+        End Try
+        Return IO.File.ReadAllLines(log)
+    End Function
 
     Private Function All(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(c).Concat({c}))
