@@ -65,12 +65,12 @@ Public Module TheProgram
     End Sub
 
     ''' <summary>Waits for an open form other than frmMain whose title contains the text.</summary>
-    Public Function Dialog(ByVal title As String) As Form
+    Public Function Dialog(ByVal title As String, Optional ByVal seconds As Integer = 20) As Form
         Dim found As Form = Nothing
         WaitFor(Function()
                     found = OnUi(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot main AndAlso f.Visible AndAlso f.Text.Contains(title)))
                     Return found IsNot Nothing
-                End Function)
+                End Function, seconds)
         Return found
     End Function
 
