@@ -101,15 +101,25 @@ Public Module TheProgram
 
     ''' <summary>Reads two bytes of the radio's memory, as hex, through Terminal Mode's read.</summary>
     Public Function RadioMemory(ByVal address As Integer) As String
+        Dim shown As String = InTerminal(Program().rbReadEE, address.ToString("X4")).TrimEnd()
+        Return shown.Substring(shown.Length - 4)
+    End Function
+
+    ''' <summary>Writes one byte, two hex digits, into the radio's memory through Terminal Mode's write.</summary>
+    Public Sub SetRadioMemory(ByVal address As Integer, ByVal value As String)
+        InTerminal(Program().rbWriteEE, address.ToString("X4") & value)
+    End Sub
+
+    Private Function InTerminal(ByVal mode As RadioButton, ByVal typed As String) As String
         Dim main As frmMain = Program()
         OnUi(Sub()
                  main.TerminalModeToolStripMenuItem.PerformClick()
-                 main.rbReadEE.PerformClick()
+                 mode.PerformClick()
              End Sub)
-        Type(main.rtbTerminal, address.ToString("X4"))
-        Dim shown As String = OnUi(Function() main.rtbTerminal.Text.TrimEnd())
+        Type(main.rtbTerminal, typed)
+        Dim shown As String = OnUi(Function() main.rtbTerminal.Text)
         OnUi(Sub() main.TerminalModeToolStripMenuItem.PerformClick())
-        Return shown.Substring(shown.Length - 4)
+        Return shown
     End Function
 
     ''' <summary>Raises the control's event through its protected On method, on the program's thread.</summary>

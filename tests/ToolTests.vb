@@ -3,14 +3,8 @@ Public Class ToolTests
 
     <Fact>
     Public Sub TerminalReadsAndWritesTheRadioMemory()
-        Dim main As frmMain = Program()
         Assert.Equal("1184", RadioMemory(&H34))
-        OnUi(Sub()
-                 main.TerminalModeToolStripMenuItem.PerformClick()
-                 main.rbWriteEE.PerformClick()
-             End Sub)
-        Type(main.rtbTerminal, "03F0AB")
-        OnUi(Sub() main.TerminalModeToolStripMenuItem.PerformClick())
+        SetRadioMemory(&H3F0, "AB")
         Assert.Equal("AB00", RadioMemory(&H3F0))
     End Sub
 
