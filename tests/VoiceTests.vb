@@ -49,6 +49,7 @@ Public Class VoiceTests
                   Raise(main.cmbNumInp, "OnSelectionChangeCommitted", EventArgs.Empty)
               End Sub)
         Answer("Message Allocation Changed")
+        WaitFor(Function() main.DataChanged)
         OpenEditor(0)
         Dim sent As String() = RadioLog(Sub()
                                             Begin(Sub() main.cmdRecordOpen1.PerformClick())
