@@ -8,6 +8,7 @@ Public Class VoiceTests
         Dim dialog As RecMsg = CType(TheProgram.Dialog("Record Message"), RecMsg)
         OnUi(Sub() dialog.cmdRecord.PerformClick())
         Answer("Record Message", "Close")
+        WaitFor(Function() dialog.IsDisposed)
     End Sub
 
     <Fact>
