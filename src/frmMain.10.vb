@@ -112,7 +112,7 @@ Partial Public Class frmMain
                 ElseIf Tune = 6 Then
                     rbAlignHiPwr.Enabled = True
                     rbAlignLowPwr.Enabled = True
-                    If rbAlignHiPwr.Checked = True Then
+                    If rbAlignLowPwr.Checked = True Then
                         Disable_PTT() ' Disable PTT
                         rtbAlignLowPwr.Enabled = False
                         usboutBuf(0) = &H15
@@ -121,7 +121,7 @@ Partial Public Class frmMain
                         DoUSBRead()
                         txtPotDmp.Text = formattedHex$(usbinBuf(0), 2)
                         rtbAlignLowPwr.Text = OldValue
-                    ElseIf rbAlignLowPwr.Checked = True Then
+                    ElseIf rbAlignHiPwr.Checked = True Then
                         Disable_PTT() ' Disable PTT
                         rtbAlignHiPwr.Enabled = False
                         usboutBuf(0) = &H17

@@ -515,7 +515,7 @@ Partial Public Class frmMain
             rbAlignLowPwr.Enabled = True
             If rbAlignHiPwr.Checked = True Then
                 Call Disable_PTT()
-                usboutBuf(0) = &H15
+                usboutBuf(0) = &H17
                 usboutBuf(1) = &HEB
                 DoUSBWrite()
                 DoUSBRead()
@@ -523,7 +523,7 @@ Partial Public Class frmMain
                 rtbAlignHiPwr.Text = OldValue
             ElseIf rbAlignLowPwr.Checked = True Then
                 Call Disable_PTT()
-                usboutBuf(0) = &H17
+                usboutBuf(0) = &H15
                 usboutBuf(1) = &HEB
                 DoUSBWrite()
                 DoUSBRead()

@@ -110,6 +110,11 @@ Public Module TheProgram
         InTerminal(Program().rbWriteEE, address.ToString("X4") & value)
     End Sub
 
+    ''' <summary>Reads a pot, &amp;H13 to &amp;H18, as hex, through Terminal Mode's Read Pots.</summary>
+    Public Function RadioPot(ByVal pot As Integer) As String
+        Return InTerminal(Program().rbReadPot, pot.ToString("X2")).TrimEnd().Substring(0, 2)
+    End Function
+
     Private Function InTerminal(ByVal mode As RadioButton, ByVal typed As String) As String
         Dim main As frmMain = Program()
         OnUi(Sub()

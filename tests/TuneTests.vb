@@ -22,6 +22,39 @@ Public Class TuneTests
     End Sub
 
     <Fact>
+    Public Sub PowerCancelRevertsTheLowPowerPot()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        Dim stored As String = RadioPot(&H15)
+        Dim sent As String() = RadioLog(Sub()
+                                            OnUi(Sub()
+                                                     main.PTuneRadioToolStripMenuItem.PerformClick()
+                                                     main.cmdPower.PerformClick()
+                                                     main.cmdTune.PerformClick()
+                                                     Raise(main.hsAlign, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, 100))
+                                                     main.CmdCancel.PerformClick()
+                                                     main.cmdExit.PerformClick()
+                                                 End Sub)
+                                        End Sub)
+        Assert.Contains(sent, Function(c) c.StartsWith("15 EB"))
+        Assert.Equal(stored, RadioPot(&H15))
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTuneMidAdjustmentRestoresTheLowPowerBox()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        OnUi(Sub()
+                 main.PTuneRadioToolStripMenuItem.PerformClick()
+                 main.cmdPower.PerformClick()
+                 main.cmdTune.PerformClick()
+                 Raise(main.hsAlign, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, 100))
+                 main.PTuneRadioToolStripMenuItem.PerformClick()
+             End Sub)
+        Assert.Equal("96", OnUi(Function() main.rtbAlignLowPwr.Text))
+    End Sub
+
+    <Fact>
     Public Sub ResetToFactoryRestoresTheFactoryAlignment()
         Dim main As frmMain = Program()
         ReadTheRadio()
