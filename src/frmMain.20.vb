@@ -87,6 +87,7 @@ Partial Public Class frmMain
             End If
         End If
         rtbFinger.Text = RadioData.Hidden.FINGER
+        OldValueFinger = rtbFinger.Text
         rtbFinger.SelectionAlignment = HorizontalAlignment.Center
 
         Try

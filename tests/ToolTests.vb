@@ -26,6 +26,19 @@ Public Class ToolTests
     End Sub
 
     <Fact>
+    Public Sub ProgramIDCancelKeepsTheFingerCode()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        OnUi(Sub()
+                 main.ProgramIDToolStripMenuItem.PerformClick()
+                 main.Cancel_Button.PerformClick()
+                 main.ProgramIDToolStripMenuItem.PerformClick()
+             End Sub)
+        Assert.Equal("ABC", OnUi(Function() main.rtbFinger.Text))
+        OnUi(Sub() main.Cancel_Button.PerformClick())
+    End Sub
+
+    <Fact>
     Public Sub SelcallToneEditIsProgrammedIntoTheRadio()
         Dim main As frmMain = Program()
         ReadTheRadio()
