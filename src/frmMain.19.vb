@@ -96,6 +96,9 @@ Partial Public Class frmMain
         ''Get Message Delay Before Transmit
         RadioData.UserPrefs.DelBeforeBeep = Val(rtbMsgDlyTX_2.Text) * 4 'User is entering in 100ms increments, radio unit is 25ms increments
 
+        'add string to data array
+        RadioData.UserPrefs.EECust = rtbCustID.Text
+
         ''Get message type on Tx
         If rbDTMF1_2.Checked Then
             ''**DTMF encoding

@@ -65,11 +65,20 @@ Public Class ExpandedRadioTests
     Public Sub ExpandedEditsAreProgrammedIntoTheRadio()
         Dim main As frmMain = Program()
         ReadTheRadio()
-        OnUi(Sub() main.cmbTxFrqTable1_3.SelectedIndex = 3)
+        OnUi(Sub()
+                 main.cmbTxFrqTable1_3.SelectedIndex = 3
+                 main.rtbCustID.Text = "GATE 9"
+             End Sub)
         ProgramTheRadio()
-        OnUi(Sub() main.cmbTxFrqTable1_3.SelectedIndex = 1)
+        OnUi(Sub()
+                 main.cmbTxFrqTable1_3.SelectedIndex = 1
+                 main.rtbCustID.Text = ""
+             End Sub)
         ReadTheRadio()
         Assert.Equal(3, OnUi(Function() main.cmbTxFrqTable1_3.SelectedIndex))
+        Assert.Equal("GATE 9", OnUi(Function() main.rtbCustID.Text))
+        OnUi(Sub() main.rtbCustID.Text = "WAREHOUSE 7 NORTH GATE")
+        ProgramTheRadio()
     End Sub
 
 End Class
