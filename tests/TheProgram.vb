@@ -112,7 +112,8 @@ Public Module TheProgram
 
     ''' <summary>Reads a pot, &amp;H13 to &amp;H18, as hex, through Terminal Mode's Read Pots.</summary>
     Public Function RadioPot(ByVal pot As Integer) As String
-        Return InTerminal(Program().rbReadPot, pot.ToString("X2")).TrimEnd().Substring(0, 2)
+        Dim shown As String = InTerminal(Program().rbReadPot, pot.ToString("X2")).TrimEnd()
+        Return shown.Substring(shown.Length - 2)
     End Function
 
     Private Function InTerminal(ByVal mode As RadioButton, ByVal typed As String) As String
