@@ -174,7 +174,7 @@ Module Comm
                 RadioData.DTMFCodeTable.DTMFLen(i, 1) = inbuf(i * 20 + cstart + 10)
                 ' The second half's digits go in columns 11 and up, which matches the j + 10 used
                 ' when writing.
-                For j = 11 To RadioData.DTMFCodeTable.DTMFLen(i, 1) + 11
+                For j = 11 To RadioData.DTMFCodeTable.DTMFLen(i, 1) + 10
                     RadioData.DTMFCodeTable.DTMFData(i, j) = inbuf(i * 20 + cstart + j)
                 Next
             End If
@@ -198,7 +198,7 @@ Module Comm
                 RadioData.IDCodeTable.IDCodeLen(i, 1) = inbuf(i * 16 + cstart + 8)
                 ' Offset +9 goes to column 8, so the second half shares the column numbering that
                 ' the writer uses with j + 7.
-                For j = 9 To RadioData.IDCodeTable.IDCodeLen(i, 1) + 9
+                For j = 9 To RadioData.IDCodeTable.IDCodeLen(i, 1) + 8
                     RadioData.IDCodeTable.IDCodeData(i, j - 1) = inbuf(i * 16 + cstart + j)
                 Next
             End If
@@ -355,7 +355,7 @@ ExitPoint:
 
 
         RadioData.UserPrefs.EnEscalateChan = IIf((inbuf(134) And &H4) <> 0, 1, 0)
-        RadioData.UserPrefs.PTTProgEn = IIf((inbuf(134) And 2) <> 0, 0, 1)
+        RadioData.UserPrefs.PTTProgEn = IIf((inbuf(134) And 2) <> 0, 1, 0)
         RadioData.UserPrefs.LBFAFB = IIf((inbuf(134) And 1) <> 0, 1, 0)
 
         RadioData.UserPrefs.DelBeforeBeep = inbuf(143)
@@ -411,7 +411,7 @@ ExitPoint:
 
             If (i < 4) Then
                 RadioData.DTMFCodeTable.DTMFLen(i, 1) = inbuf(i * 20 + cstart + 10)
-                For j = 11 To RadioData.DTMFCodeTable.DTMFLen(i, 1) + 11
+                For j = 11 To RadioData.DTMFCodeTable.DTMFLen(i, 1) + 10
                     RadioData.DTMFCodeTable.DTMFData(i, j) = inbuf(i * 20 + cstart + j)
                 Next
             End If
@@ -429,7 +429,7 @@ ExitPoint:
 
             If (i < 4) Then
                 RadioData.IDCodeTable.IDCodeLen(i, 1) = inbuf(i * 16 + cstart + 8)
-                For j = 9 To RadioData.IDCodeTable.IDCodeLen(i, 1) + 9
+                For j = 9 To RadioData.IDCodeTable.IDCodeLen(i, 1) + 8
                     RadioData.IDCodeTable.IDCodeData(i, j - 1) = inbuf(i * 16 + cstart + j)
                 Next
             End If
@@ -551,12 +551,12 @@ ExitPoint2:
 
 
     ''' <summary>
-    ''' Returns the number of days from the base date to today. The base date is set only for the
-    ''' patterns M/d/yyyy and d/MM/yyyy. The position and length counts gathered in the loop do not
+    ''' Returns the number of days from the base date to today. The base date is 31 December 2010
+    ''' for every pattern. The position and length counts gathered in the loop do not
     ''' affect the result.
     ''' </summary>
     Public Function GetDate() As Long
-        Dim ZeroDate As Date
+        Dim ZeroDate As Date = New Date(2010, 12, 31)
         Dim monthstart As Short = 0
         Dim dstart As Short = 0
         Dim ystart As Short = 0
@@ -659,9 +659,9 @@ ExitPoint2:
         If RadioData.UserPrefs.NumInp = 3 Then
             outBuf(78) = &HC0
         End If
-        ' The input count goes in the top two bits and Inp_Msgs is added below it. Inp_Msgs must
-        ' have its top two bits clear, or the sum changes the count or overflows the Byte.
-        outBuf(78) = outBuf(78) + RadioData.UserPrefs.Inp_Msgs
+        ' The input count goes in the top two bits and the low six bits of Inp_Msgs are added
+        ' below it.
+        outBuf(78) = outBuf(78) + (RadioData.UserPrefs.Inp_Msgs And &H3F)
         outBuf(79) = RadioData.UserPrefs.Msg_Recorded
 
         outBuf(&H5C) = Asc(Mid$(RadioData.Hidden.FINGER & "   ", 1, 1))               ' new finger prints on 6/27/01
@@ -911,7 +911,7 @@ ExitPoint2:
         If RadioData.UserPrefs.NumInp = 3 Then
             outBuf(&H4E) = &HC0
         End If
-        outBuf(&H4E) = outBuf(&H4E) + RadioData.UserPrefs.Inp_Msgs
+        outBuf(&H4E) = outBuf(&H4E) + (RadioData.UserPrefs.Inp_Msgs And &H3F)
         outBuf(&H4F) = RadioData.UserPrefs.Msg_Recorded
 
         outBuf(&H5C) = Asc(Mid$(RadioData.Hidden.FINGER & "   ", 1, 1))               ' new finger prints on 6/27/01
@@ -1277,9 +1277,9 @@ ExitPoint2:
                 outBufCtr = outBufCtr + 1
             Else
                 ' Skips a protected run up to the first writable address. After 439 every address
-                ' up to 1023 is blocked, so the counter runs on to 1024 and the check below ends
+                ' up to 1023 is blocked, so the counter runs on to 511 and the check below ends
                 ' the loop.
-                Do While Not OKtoWriteHere(outBufCtr, RType, Name, Rev, mem_map_id)
+                Do While outBufCtr < 511 AndAlso Not OKtoWriteHere(outBufCtr, RType, Name, Rev, mem_map_id)
                     outBufCtr = outBufCtr + 1
                 Loop
                 If outBufCtr >= 511 Then Exit Do
