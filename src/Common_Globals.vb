@@ -545,8 +545,8 @@ Module Common_Globals
     Public Const RQT452_PS_FWREV As Double = 32.01
     Public Const RQT452_PS_FNAM As String = "RQT-452-PS"
     Public Const RQT452_PS_NAM As String = "RQT-452-PS"
-    Public Const RQT452_PS As Integer = 34
-    Public Const RQT452_PS_I As Integer = 34
+    Public Const RQT452_PS As Integer = 47
+    Public Const RQT452_PS_I As Integer = 47
     Public Const RQT452_PS_RTYPE As Integer = RQT151_451
     Public Const RQT452_PS_MODEL As Integer = 17   'RQA or RQT With PS_Recvr
     ' CE Canada Models
@@ -707,7 +707,7 @@ Module Common_Globals
     Public Const RQA451_ETSI_FNAM As String = "RQA-451-ETSI"
     Public Const RQA451_ETSI_NAM As String = "RQA-451-ETSI"
     ''' <summary>
-    ''' &amp;H2E is 46, the highest slot LoadRadioList writes; it follows RQA451_CA_GMRS_B at 45.
+    ''' &amp;H2E is 46; it follows RQA451_CA_GMRS_B at 45.
     ''' </summary>
     Public Const RQA451_ETSI As Integer = &H2E
     Public Const RQA451_ETSI_I As Integer = &H2E
@@ -1844,8 +1844,7 @@ Module Common_Globals
         Dim TmpDiff As Single
         Dim FirstFlag As Integer
         ' RadioListSize is the highest index, not a count, so this inclusive loop visits all 48
-        ' slots, 0 to 47. Slot 47 is never written by LoadRadioList and keeps radio type 0 and
-        ' model info 0, so it can match only a search for radio type 0.
+        ' slots, 0 to 47. Slot 47 holds the RQT-452-PS entry.
         For ListIndex = 0 To RadioListSize
             If FirstFlag = 0 Then    'Search for smallest positive difference in version number, 
                 '      if no differences are positive look for the smallest negative difference
