@@ -48,7 +48,7 @@ Module Range
         thisMin = Val(freqToStr(RadioData.ReadOnlys.RADFRQL))
 
         ' The Text is converted to a number for each comparison, so both limits are inclusive.
-        If ((field.Text > thisMax) Or (field.Text < thisMin)) Then
+        If ((Not IsNumeric(field.Text)) OrElse ((field.Text > thisMax) Or (field.Text < thisMin))) Then
 
             field.ForeColor = Color.Red
 
@@ -137,7 +137,7 @@ Module Range
         ' An empty field is treated as 0, and the 0 is written back into the box.
         If field.Text = "" Then field.Text = "0"
 
-        If field.Text > thisMax Then
+        If (Not IsNumeric(field.Text)) OrElse field.Text > thisMax Then
 
             field.ForeColor = Color.Red
 
@@ -186,7 +186,7 @@ Module Range
 
         If field.Text = "" Then field.Text = "0"
 
-        If field.Text > thisMax Then
+        If (Not IsNumeric(field.Text)) OrElse field.Text > thisMax Then
 
             field.ForeColor = Color.Red
 
