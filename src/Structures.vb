@@ -387,7 +387,7 @@ Module Structures
         Dim tempIndex As Byte
         ' Index selects a ChanStruct row, 0 to 5. Column 1 supplies the FreqTable entry after the
         ' BCD conversion.
-        tempIndex = BcdToBin(RadioData.ChanStruct(Index, 1) - 1)
+        tempIndex = BcdToBin(RadioData.ChanStruct(Index, 1)) - 1
         TableFreqStr = FormatFreq(RadioData.FreqTable(tempIndex))
     End Function
 #End Region
