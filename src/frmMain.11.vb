@@ -268,7 +268,7 @@ Partial Public Class frmMain
                 chkWidebandINPUT_3.Enabled = False
                 chkWidebandINPUT_3.Checked = False
             Else
-                If RadioData.ChanStruct(ii, 0) = 0 Then
+                If RadioData.ChanStruct(ii, 0) = 0 And Not ETSI Then
                     If RadioData.ChanStruct(ii, 1) > cmbTxFrqTable1_3.Items.Count - 1 Then
                         MsgBox("Error Loading Table Frequency data for Input " & Str(ChanIndex) & ". Being set to 1.", vbOKOnly, "Form System Error")
                         cmbTxFrqTable1_3.SelectedIndex = 1
