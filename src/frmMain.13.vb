@@ -208,7 +208,7 @@ Partial Public Class frmMain
             rtbMsgLoc8Rec.BackColor = Color.White
             rtbMsgLoc8Rec.ForeColor = Color.Black
 
-            rtbMsgLoc9Rec.Text = CStr(IIf((RadioData.UserPrefs.Msg_Recorded3 And 132), "Yes", "No"))
+            rtbMsgLoc9Rec.Text = CStr(IIf((RadioData.UserPrefs.Msg_Recorded3 And 128), "Yes", "No"))
             rtbMsgLoc9Rec.SelectionAlignment = HorizontalAlignment.Center 'Change in v 1.1.1.3
             rtbMsgLoc9Rec.BackColor = Color.White
             rtbMsgLoc9Rec.ForeColor = Color.Black
