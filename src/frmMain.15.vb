@@ -24,7 +24,7 @@ Partial Public Class frmMain
         If IsNumeric(NewText) Then
 
             If VHFmodel = True Then
-                CurFreq = Val(NewText) * 1000000
+                CurFreq = Val(Replace(NewText, ",", ".")) * 1000000
                 TempFreq = (CurFreq + 1562.5) \ 3125
                 ' Finds the nearest 2.5 kHz step. 151.821 MHz gives 151,822,250 \ 2500 = 60728,
                 ' which leaves a 1000 Hz remainder, so it is rejected. 151.82 MHz divides exactly.
@@ -45,7 +45,7 @@ Partial Public Class frmMain
                 End If
 
             Else
-                CurFreq = Val(NewText) * 1000000
+                CurFreq = Val(Replace(NewText, ",", ".")) * 1000000
                 TempFreq = (CurFreq + 1562.5) \ 3125
                 ' Non-VHF models use 6.25 kHz steps. 462.5625 MHz is exactly 74010 steps.
                 tfreqMod5 = (CurFreq + 3125) \ 6250
