@@ -107,10 +107,10 @@ Partial Public Class frmMain
     End Sub
     Private Function DQCCodeFromIndex(ByVal Index As Integer, ByVal cmbRxScc As ComboBox) As Long
         Dim sTmp As String = ""
-        ' The selected index text is read as an octal literal; for example, index 23 gives "&O23",
-        ' which is 19. Only the last three digits are kept.
-        sTmp = "&O" & Trim(Microsoft.VisualBasic.Right(CStr(cmbRxScc.SelectedIndex), 3))
-        ' The squelch code is 32768 plus the octal value, so index 23 gives 32787.
+        ' The last three characters of the entry at Index are read as an octal literal; for
+        ' example, "DQC 023" gives "&O023", which is 19.
+        sTmp = "&O" & Trim(Microsoft.VisualBasic.Right(CStr(cmbRxScc.Items(Index)), 3))
+        ' The squelch code is 32768 plus the octal value, so "DQC 023" gives 32787.
         Return (CLng(32768) + CLng(sTmp)) 'Use DQC
     End Function
     Public Function ComitData() As Boolean
