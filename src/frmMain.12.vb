@@ -186,7 +186,8 @@ Partial Public Class frmMain
                         chkLatchClosed1.Visible = False
                         chkLatchOpen1.Visible = False
 
-                        chkPressNHoldRes.Checked = RadioData.MessageRepeatData.PressNHoldRes(i, 8)
+                        ' A latch input keeps press-and-hold on its momentary side only.
+                        chkPressNHoldRes.Checked = RadioData.MessageRepeatData.PressNHoldRes(i, 8) Or RadioData.MessageRepeatData.PressNHoldRes(i, 9)
 
                     Case 2
                         ' Analog inputs use the latch check boxes instead of the latch radio

@@ -168,7 +168,7 @@ Partial Public Class frmMain
         End If
 
         'save hysteresis if less than (highAnaAlrm - lowAnaAlrm) for both inputs
-        If (rtbHyst1.Text / 1000) < ((rtbHiAnaSetPt1.Text) - (rtbLoAnaSetPt1.Text)) Then
+        If CDbl(rtbHyst1.Text) < ((rtbHiAnaSetPt1.Text) - (rtbLoAnaSetPt1.Text)) Then
             ' Uses the same 0 to 5 scaling, so 0.5 gives 25.55 and stores 26.
             RadioData.Hysteresis(k) = CInt((rtbHyst1.Text / 5 * 255) + 0.05)
         Else
@@ -232,7 +232,7 @@ Partial Public Class frmMain
                 RadioData.MessageRepeatData.PressNHoldRes(k, 8) = False
                 RadioData.MessageRepeatData.PressNHoldRes(k, 9) = False
             End If
-        Else
+        ElseIf rbAnalog1.Checked Then
             RadioData.MessageRepeatData.PressNHoldRes(k, 8) = chkPressNHoldRes.Checked
             RadioData.MessageRepeatData.PressNHoldRes(k, 9) = chkPressNHoldRes.Checked
         End If
@@ -309,7 +309,7 @@ Partial Public Class frmMain
             If rtbDTMF_1cl.TextLength = 0 Then
                 'Read Format of DTMF Code table
                 RadioData.DTMFCodeTable.DTMFLen(k, 1) = 0
-                For row = 10 To 18
+                For row = 11 To 20
                     '10 thru 20, First 1 thru 10 = length, 11 thru 20; restrieve code
                     RadioData.DTMFCodeTable.DTMFData(k, row) = 0
                 Next
@@ -331,7 +331,7 @@ Partial Public Class frmMain
                 RadioData.DTMFCodeTable.DTMFData(k, row) = 0
             Next
             RadioData.DTMFCodeTable.DTMFLen(k, 1) = 0
-            For row = 10 To 18
+            For row = 10 To 20
                 RadioData.DTMFCodeTable.DTMFData(k, row) = 0
             Next
         End If
@@ -438,7 +438,7 @@ Partial Public Class frmMain
                 RadioData.DTMFCodeTable.DTMFData(k, row) = 0
             Next
             RadioData.DTMFCodeTable.DTMFLen(k, 1) = 0
-            For row = 10 To 18 '20=00h
+            For row = 10 To 20 '20=00h
                 RadioData.DTMFCodeTable.DTMFData(k, row) = 0
             Next
 
