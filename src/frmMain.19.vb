@@ -91,7 +91,7 @@ Partial Public Class frmMain
         RadioData.MessageRepeatData.PressNHoldRes(Buf, 8) = IIf(chkPressNHoldRes_2.Checked, 1, 0)
 
         ''Set pla PTT programming enable
-        RadioData.UserPrefs.PTTProgEn = IIf(chkPTTProgEn.Checked, False, True)
+        RadioData.UserPrefs.PTTProgEn = IIf(chkPTTProgEn.Checked, True, False)
 
         ''Get Message Delay Before Transmit
         RadioData.UserPrefs.DelBeforeBeep = Val(rtbMsgDlyTX_2.Text) * 4 'User is entering in 100ms increments, radio unit is 25ms increments
@@ -105,7 +105,7 @@ Partial Public Class frmMain
             If rtbDTMF_1cl_2.TextLength = 0 Then
                 ''Clear DTMF info from table
                 RadioData.DTMFCodeTable.DTMFLen(Buf, 1) = 0
-                For sngI = 10 To 18
+                For sngI = 10 To 20
                     RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
                 Next
             Else
@@ -128,7 +128,7 @@ Partial Public Class frmMain
                 RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
             Next
             RadioData.DTMFCodeTable.DTMFLen(Buf, 1) = 0
-            For sngI = 10 To 18
+            For sngI = 10 To 20
                 RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
             Next
         End If
@@ -198,7 +198,7 @@ Partial Public Class frmMain
                 RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
             Next
             RadioData.DTMFCodeTable.DTMFLen(Buf, 1) = 0
-            For sngI = 10 To 18
+            For sngI = 10 To 20
                 RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
             Next
 
@@ -300,7 +300,7 @@ Partial Public Class frmMain
                 If rtbDTMF_ESC.TextLength = 0 Then
                     ''Clear DTMF info from table
                     RadioData.DTMFCodeTable.DTMFLen(Buf, 0) = 0
-                    For sngI = 1 To 8
+                    For sngI = 1 To 9
                         RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
                     Next
                 Else
@@ -318,7 +318,7 @@ Partial Public Class frmMain
                     RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
                 Next
                 RadioData.DTMFCodeTable.DTMFLen(Buf, 1) = 0
-                For sngI = 10 To 18
+                For sngI = 10 To 20
                     RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
                 Next
             End If
@@ -375,7 +375,7 @@ Partial Public Class frmMain
                     RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
                 Next
                 RadioData.DTMFCodeTable.DTMFLen(Buf, 1) = 0
-                For sngI = 10 To 18
+                For sngI = 10 To 20
                     RadioData.DTMFCodeTable.DTMFData(Buf, sngI) = 0
                 Next
 
