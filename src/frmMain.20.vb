@@ -190,6 +190,8 @@ Partial Public Class frmMain
             DataGridView1.Rows(12).Visible = False
             DataGridView1.Rows(16).Visible = False
             DataGridView1.Rows(27).Visible = False
+            col_Input_1.HeaderText = "Input 1"
+            col_Pwr_Opt.HeaderText = "Power Options"
             DataGridView1.Rows(14).HeaderCell.Value = "Holdoff Time Open"
             DataGridView1.Rows(15).HeaderCell.Value = "Holdoff Time Closed"
             DataGridView1.Rows(18).HeaderCell.Value = "Play Message On Transmission: Reset"
@@ -264,6 +266,7 @@ Partial Public Class frmMain
         DisableMenus()
         MenuStrip1.Visible = False
 
+        Dim prevChanIndex = ChanIndex
         ' ChanIndex is 1 to 4 for inputs and 5 for power, and OK uses it to decide what to commit.
         ChanIndex = DataGridView1.CurrentCell.ColumnIndex + 1
         Dim col As Byte = DataGridView1.CurrentCell.ColumnIndex
@@ -311,8 +314,10 @@ Partial Public Class frmMain
             gbMain.Visible = False
             tlpOK_Cancel.Visible = True
         Else
-            ' A column that is not in use opens nothing and only brings the menu back.
+            ' A column that is not in use opens nothing and brings the menu back as it was.
             MenuStrip1.Visible = True
+            EnableMenus()
+            ChanIndex = prevChanIndex
         End If
 
         tlpOK_Cancel.BringToFront()
@@ -328,6 +333,9 @@ Partial Public Class frmMain
         Dim inputindex As Byte
 
         inputindex = ChanIndex - 1
+        If ChanIndex = 7 AndAlso Not SelcallFieldsValid() Then
+            Exit Sub
+        End If
         EnableMenus()
 
         If ExpandedModel Then
@@ -338,6 +346,9 @@ Partial Public Class frmMain
                 ret = ComitExpandData()
                 If ret Then
                     gbInput1.Visible = False
+                Else
+                    DisableMenus()
+                    Exit Sub
                 End If
             ElseIf ChanIndex = 6 Then 'Program ID
                 gbProgID.Visible = False
@@ -408,6 +419,10 @@ Partial Public Class frmMain
                         rtbDTMF_1cl.Text = ""
                     End If
                     UpdateGrid()
+                Else
+                    gbMain.Visible = False
+                    DisableMenus()
+                    Exit Sub
                 End If
             ElseIf ChanIndex = 5 Then
                 Dim ret As Boolean = ComitPowerData()
@@ -421,6 +436,10 @@ Partial Public Class frmMain
                         rtbDTMF_Power.Text = ""
                     End If
                     UpdateGrid()
+                Else
+                    gbMain.Visible = False
+                    DisableMenus()
+                    Exit Sub
                 End If
             ElseIf ChanIndex = 6 Then 'Program ID
                 gbProgID.Visible = False
@@ -465,11 +484,18 @@ Partial Public Class frmMain
             End If
         End If
 
-        ' The menu comes back and OK/Cancel are hidden even when a commit failed.
+        ' The menu comes back and OK/Cancel are hidden once the panel has closed.
         MenuStrip1.Visible = True
         tlpOK_Cancel.Visible = False
 
     End Sub
+
+    Private Function SelcallFieldsValid() As Boolean
+        For Each box As Control In New Control() {rtbIDCode0, rtbIDCode1, rtbIDCode2, rtbIDCode3, rtbIDCode4, rtbIDCode5, rtbIDCode6, rtbIDCode7, rtbIDCode8, rtbIDCode9, rtbIDCodeE, rtbIDDelay, rtbIDDuration}
+            If Not IsNumeric(box.Text) Then Return False
+        Next
+        Return True
+    End Function
 
 #End Region
 
