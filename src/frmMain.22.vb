@@ -207,9 +207,13 @@ Partial Public Class frmMain
                 rtbMsgDlyTX_2.Text = OldValue  'out of range, ask again do not reload default
                 rtbMsgDlyTX_2.SelectionAlignment = HorizontalAlignment.Center
             Else
-                ' Enter here always rounds to quarters, while Leave below whole-rounds when rbPS1s
-                ' is checked.
-                rtbMsgDlyTX_2.Text = CInt(CDbl(rtbMsgDlyTX_2.Text) * 4.0) / 4.0   'round it
+                ' Enter here rounds like Leave below: whole numbers when rbPS1s is checked, else
+                ' quarters.
+                If rbPS1s.Checked = True Then
+                    rtbMsgDlyTX_2.Text = CInt(rtbMsgDlyTX_2.Text)   'round it
+                Else
+                    rtbMsgDlyTX_2.Text = CInt(CDbl(rtbMsgDlyTX_2.Text) * 4.0) / 4.0   'round it
+                End If
                 rtbMsgDlyTX_2.SelectionAlignment = HorizontalAlignment.Center
             End If
         Else
