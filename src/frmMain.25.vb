@@ -214,7 +214,7 @@ Partial Public Class frmMain
         End If
         PrintLine(FilePrn, svfreq)
 
-        Print(1, "END")
+        Print(FilePrn, "END")
         FileClose(FilePrn)
 
 
@@ -222,6 +222,8 @@ Partial Public Class frmMain
 
 ' Any runtime error above jumps here, including a negative Space count or a failed file open.
 Err_Renamed:
+        On Error Resume Next
+        FileClose(FilePrn)
         MsgBox("Error saving printing data.", MsgBoxStyle.OkOnly, "Saving Print Data Error")
         Return False
 
