@@ -196,13 +196,14 @@ Partial Public Class frmMain
         End If
         PrintLine(x, xtline)
 
-        Print(1, "END")
+        Print(x, "END")
 
         FileClose(x)
 
         Return True
 
 errout:
+        If x > 0 Then FileClose(x)
         MsgBox("Error saving printing data.", vbOKOnly, "Saving Print Data Error")
         Return False
     End Function
