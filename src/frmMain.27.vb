@@ -12,10 +12,12 @@ Partial Public Class frmMain
         On Error GoTo L0
         Dim FileNum As Integer = FreeFile()
         Dim strLine As String
+        Dim FileIsOpen As Boolean = False
         Common_Globals.MyFileName = "Print.txt"
         ' Output mode creates the file or truncates an existing one, so each run replaces the
         ' previous report.
         FileOpen(FileNum, Common_Globals.AppPath & "\print.txt", OpenMode.Output)
+        FileIsOpen = True
         Space(62 - lblModel.Text.Length)
         ' The date and time use the current culture's formats. The trailing vbCrLf adds a blank
         ' line after the header.
@@ -303,10 +305,12 @@ Partial Public Class frmMain
         Exit Function
 L0:
         MsgBox("Error saving printing data.", MsgBoxStyle.OkOnly, "Saving Print Data Error")
-        ' An error raised inside the handler, such as when FileOpen itself failed, is not caught
-        ' again here and passes to the caller.
-        Print(FileNum, "END")
-        FileClose(FileNum)
+        ' An error raised inside the handler is not caught again here and passes to the caller.
+        ' The file is only written and closed if FileOpen succeeded.
+        If FileIsOpen Then
+            Print(FileNum, "END")
+            FileClose(FileNum)
+        End If
         Save_Print_File_RQT = False
     End Function
 
