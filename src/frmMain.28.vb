@@ -99,6 +99,8 @@ Partial Public Class frmMain
         Else
             e.HasMorePages = False
         End If
+        strFormat.Dispose()
+        theFont.Dispose()
     End Sub
 
     Private Sub chkLatchClosed1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLatchClosed1.Click
@@ -393,7 +395,7 @@ Partial Public Class frmMain
         Else
             lblTimeBetweenMsgESC.Enabled = True
             cmbTimeBetweenMsgESC.Enabled = True
-            pnlANISecondChannel.Enabled = True
+            pnlANISecondChannel.Enabled = chkEscalateEn.Checked
 
             ' The group is enabled first and then made to follow chkEscalateEn. The net result is
             ' that it is enabled only when escalation is enabled.
