@@ -389,14 +389,15 @@ Partial Public Class frmMain
                     ToolTip1.SetToolTip(Me.rtbClosed_Time1, "This is the allotted time for the KEYFOB-2 voice message")
 
 
-                ' Only Case 1 relabels the record buttons. In Cases 2 to 4, cmdRecordOpen1 and
-                ' cmdRecordClosed1 keep the text from the generic section.
+                ' Each Case relabels the record buttons along with the play buttons.
                 Case 2
                     ToolTip1.SetToolTip(Me.cmbDebounceTimeOp1, "Specifies the KEYFOB-3 Dwell Time or Holdoff Time.")
                     ToolTip1.SetToolTip(Me.cmbDebounceTimeCl1, "Specifies the KEYFOB-4 Dwell Time or Holdoff Time.")
                     ToolTip1.SetToolTip(Me.chkLatchOpen1, "When selected, the Input will be latched on KEYFOB-3.")
                     ToolTip1.SetToolTip(Me.chkLatchClosed1, "When selected, the Input will be latched on KEYFOB-4.")
 
+                    ToolTip1.SetToolTip(Me.cmdRecordOpen1, "Click to Record the KEYFOB-3 message.")
+                    ToolTip1.SetToolTip(Me.cmdRecordClosed1, "Click to Record the KEYFOB-4 message.")
                     ToolTip1.SetToolTip(Me.cmdPlayOpen1, "Click to Play the KEYFOB-3 message.")
                     ToolTip1.SetToolTip(Me.cmdPlayClosed1, "Click to Play the KEYFOB-4 message.")
                     ToolTip1.SetToolTip(Me.rtbMsgInp_1_Op_Rec, "KEYFOB-3 Message recorded.")
@@ -410,6 +411,8 @@ Partial Public Class frmMain
                     ToolTip1.SetToolTip(Me.chkLatchOpen1, "When selected, the Input will be latched on KEYFOB-5.")
                     ToolTip1.SetToolTip(Me.chkLatchClosed1, "When selected, the Input will be latched on KEYFOB-6.")
 
+                    ToolTip1.SetToolTip(Me.cmdRecordOpen1, "Click to Record the KEYFOB-5 message.")
+                    ToolTip1.SetToolTip(Me.cmdRecordClosed1, "Click to Record the KEYFOB-6 message.")
                     ToolTip1.SetToolTip(Me.cmdPlayOpen1, "Click to Play the KEYFOB-5 message.")
                     ToolTip1.SetToolTip(Me.cmdPlayClosed1, "Click to Play the KEYFOB-6 message.")
                     ToolTip1.SetToolTip(Me.rtbMsgInp_1_Op_Rec, "KEYFOB-5 Message recorded.")
@@ -423,6 +426,8 @@ Partial Public Class frmMain
                     ToolTip1.SetToolTip(Me.chkLatchOpen1, "When selected, the Input will be latched on KEYFOB-7.")
                     ToolTip1.SetToolTip(Me.chkLatchClosed1, "When selected, the Input will be latched on KEYFOB-8.")
 
+                    ToolTip1.SetToolTip(Me.cmdRecordOpen1, "Click to Record the KEYFOB-7 message.")
+                    ToolTip1.SetToolTip(Me.cmdRecordClosed1, "Click to Record the KEYFOB-8 message.")
                     ToolTip1.SetToolTip(Me.cmdPlayOpen1, "Click to Play the KEYFOB-7 message.")
                     ToolTip1.SetToolTip(Me.cmdPlayClosed1, "Click to Play the KEYFOB-8 message.")
                     ToolTip1.SetToolTip(Me.rtbMsgInp_1_Op_Rec, "KEYFOB-7 Message recorded.")
