@@ -329,7 +329,10 @@ Partial Public Class frmMain
                         ' The first line must name the radio type, and it must match
                         ' ExpandedModel. RQT files are accepted only for the standard model, RQA
                         ' files only for the expanded one.
-                        Dim ProgFile As String = My.Computer.FileSystem.OpenTextFileReader(FileName).ReadLine()
+                        Dim ProgFile As String
+                        Using ProgReader As StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
+                            ProgFile = ProgReader.ReadLine()
+                        End Using
 
                         If ProgFile = "RADIOTYPE=RQT151_451" And ExpandedModel = False Then
                             Srec_image = My.Computer.FileSystem.ReadAllBytes(FileName)
