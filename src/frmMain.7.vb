@@ -164,7 +164,10 @@ Partial Public Class frmMain
         xOpenFileDialog.InitialDirectory = Application.StartupPath
         If xOpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             FileName = xOpenFileDialog.FileName
-            Dim firstLine = My.Computer.FileSystem.OpenTextFileReader(FileName).ReadLine()
+            Dim firstLine As String
+            Using firstLineReader As StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
+                firstLine = firstLineReader.ReadLine()
+            End Using
 
             ' The first line of the .s19 file must be a RADIOTYPE header. The RQT image is
             ' accepted only below firmware 32.5, and the RQA image only at 32.5 or later.
@@ -432,8 +435,7 @@ Partial Public Class frmMain
         If rbFirmVer.Checked Then
             Read_FWVer()
             rtbFirmVer.Text = formattedHex(usbinBuf(0), 2) & "." & formattedHex(usbinBuf(1), 2) & Chr(13)
-            ' fwrev is replaced by the conversion of this display text, which ends in Chr(13).
-            fwrev = rtbFirmVer.Text
+            ' fwrev keeps the value Read_FWVer computed; the display text is not converted back.
 
         End If
     End Sub
