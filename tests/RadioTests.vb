@@ -44,6 +44,46 @@ Public Class RadioTests
         Assert.True(OnUi(Function() main.MenuStrip1.Visible))
     End Sub
 
+    <Fact>
+    Public Sub UnusedInputColumnLeavesTheMenusUsable()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        OpenEditor(3)
+        Assert.True(OnUi(Function() main.MenuStrip1.Visible AndAlso main.ReadRadioToolStripMenuItem.Enabled))
+    End Sub
+
+    <Fact>
+    Public Sub RefusedInputSettingsKeepTheEditorOpen()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        OpenEditor(0)
+        OnUi(Sub()
+                 main.rbAnalog1.PerformClick()
+                 main.rtbHiAnaSetPt1.Text = "3"
+                 main.rtbLoAnaSetPt1.Text = "1"
+                 main.rtbHyst1.Text = "2.5"
+             End Sub)
+        Begin(Sub() main.OK_Button.PerformClick())
+        Answer("Form System Error")
+        WaitFor(Function() OnUi(Function() Not main.gbMain.Visible))
+        Assert.True(OnUi(Function() main.gbInput1.Visible AndAlso main.tlpOK_Cancel.Visible))
+        OnUi(Sub() main.Cancel_Button.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub MalformedDelayIsRefused()
+        Dim main As frmMain = Program()
+        ReadTheRadio()
+        Dim before As String = OnUi(Function() main.rtbMsgDlyTX.Text)
+        OnUi(Sub()
+                 Raise(main.rtbMsgDlyTX, "OnEnter", EventArgs.Empty)
+                 main.rtbMsgDlyTX.Text = "1.2.3"
+             End Sub)
+        Begin(Sub() Raise(main.rtbMsgDlyTX, "OnLeave", EventArgs.Empty))
+        Answer("Out of Range!")
+        WaitFor(Function() OnUi(Function() main.rtbMsgDlyTX.Text = before))
+    End Sub
+
 End Class
 
 
@@ -79,6 +119,21 @@ Public Class ExpandedRadioTests
         Assert.Equal("GATE 9", OnUi(Function() main.rtbCustID.Text))
         OnUi(Sub() main.rtbCustID.Text = "WAREHOUSE 7 NORTH GATE")
         ProgramTheRadio()
+    End Sub
+
+    <Fact>
+    Public Sub ExpandedSettingsSurviveProgrammingUnchanged()
+        Dim main As frmMain = Program()
+        SetRadioMemory(&H4E, "80")
+        Try
+            ReadTheRadio()
+            Assert.False(OnUi(Function() main.chkPTTProgEn.Checked))
+            ProgramTheRadio()
+            Assert.Equal("8000", RadioMemory(&H4E))
+            Assert.Equal("0100", RadioMemory(&H86))
+        Finally
+            SetRadioMemory(&H4E, "00")
+        End Try
     End Sub
 
 End Class
