@@ -1089,7 +1089,7 @@ ExitPoint2:
         Dim temp As Integer
         Dim i As Integer
 
-        usboutBuf(0) = &H47 'G
+        usboutBuf(0) = cmd_Dmp_EE_Term
         address = 0
         EEString = ""
 
@@ -1131,7 +1131,7 @@ ExitPoint2:
         Dim temp As Integer
         Dim i As Integer
 
-        usboutBuf(0) = &H47 'G
+        usboutBuf(0) = cmd_Dmp_EE_Term
         address = 0
         EEString = ""
 
@@ -1240,7 +1240,7 @@ ExitPoint2:
 
         ' Command byte 2 writes one byte. SendChar2 fills bytes 1-4 with the address and bytes 5-6
         ' with the data.
-        usboutBuf(0) = &H2
+        usboutBuf(0) = cmd_Wrt_EE
         outBufCtr = 0
 
         Do

@@ -130,7 +130,7 @@ Partial Public Class frmMain
     ''' Command &amp;H91 with 1 keys the transmitter; Disable_PTT sends &amp;H91 with 0.
     ''' </summary>
     Public Sub Enable_PTT()
-        usboutBuf(0) = &H91
+        usboutBuf(0) = cmd_EnDis_PTT
         usboutBuf(1) = Convert.ToInt32("1", 16)
         DoUSBWrite()
         DoUSBRead()
@@ -138,14 +138,14 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub Disable_PTT()
-        usboutBuf(0) = &H91
+        usboutBuf(0) = cmd_EnDis_PTT
         usboutBuf(1) = Convert.ToInt32("0", 16)
         DoUSBWrite()
         DoUSBRead()
 
-        ' After unkeying, &H62 is also set to 0, the value used by every mode except the
+        ' After unkeying, cmd_En_FT is also sent with 0, the value used by every mode except the
         ' voice-deviation ones.
-        usboutBuf(0) = &H62
+        usboutBuf(0) = cmd_En_FT
         usboutBuf(1) = Convert.ToInt32("0", 16)
         DoUSBWrite()
         DoUSBRead()
@@ -172,7 +172,7 @@ Partial Public Class frmMain
             SendChar(55, "00")
             DoUSBRead()
 
-            usboutBuf(0) = &H77
+            usboutBuf(0) = cmd_Set_Chan
             ' The 5 is converted to the text "5" and parsed as hex, which still gives 5.
             usboutBuf(1) = Convert.ToInt32(5, 16)
             DoUSBWrite()
@@ -195,10 +195,10 @@ Partial Public Class frmMain
             SendChar(55, "00")
             DoUSBRead()
 
-            usboutBuf(0) = &H77
+            usboutBuf(0) = cmd_Set_Chan
             usboutBuf(1) = Convert.ToInt32(5, 16)
             DoUSBWrite()
-            usboutBuf(0) = &H62
+            usboutBuf(0) = cmd_En_FT
             usboutBuf(1) = Convert.ToInt32("0", 16)
             DoUSBWrite()
             DoUSBRead()
@@ -223,11 +223,11 @@ Partial Public Class frmMain
                 SendChar(55, "00")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("1", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -251,11 +251,11 @@ Partial Public Class frmMain
                 SendChar(55, "12")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("1", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -287,11 +287,11 @@ Partial Public Class frmMain
                 SendChar(55, "00")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("1", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -321,11 +321,11 @@ Partial Public Class frmMain
                 SendChar(55, "12")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("0", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -353,11 +353,11 @@ Partial Public Class frmMain
                 SendChar(55, "12")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("0", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -392,11 +392,11 @@ Partial Public Class frmMain
                 SendChar(55, "00")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("0", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -434,11 +434,11 @@ Partial Public Class frmMain
                 SendChar(55, "00")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("0", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -498,17 +498,17 @@ Partial Public Class frmMain
             End If
 
         ElseIf Tune = 6 Then
-            ' High power sends no &H2 or SendChar step before &H77.
+            ' High power sends no &H2 or SendChar step before cmd_Set_Chan.
             If rbAlignHiPwr.Checked = True Then
                 'Tune High Power
                 rbAlignHiPwr.Enabled = True
                 rbAlignLowPwr.Enabled = False
                 TuneEnabled = 23
                 OldValue = rtbAlignHiPwr.Text
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("0", 16)
                 DoUSBWrite()
                 DoUSBRead()
@@ -530,11 +530,11 @@ Partial Public Class frmMain
                 SendChar(55, "00")
                 DoUSBRead()
 
-                usboutBuf(0) = &H77
+                usboutBuf(0) = cmd_Set_Chan
                 usboutBuf(1) = Convert.ToInt32(5, 16)
                 DoUSBWrite()
 
-                usboutBuf(0) = &H62
+                usboutBuf(0) = cmd_En_FT
                 usboutBuf(1) = Convert.ToInt32("0", 16)
                 DoUSBWrite()
                 DoUSBRead()

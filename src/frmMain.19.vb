@@ -406,12 +406,12 @@ ErrHand:    ''An unknown error has occurred
     Private Sub cbPTT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPTT.CheckedChanged
         If chkPTT.Checked Then
             chkPTT.Text = "Un-Key"
-            usboutBuf(0) = &H91
+            usboutBuf(0) = cmd_EnDis_PTT
             usboutBuf(1) = Convert.ToInt32("1", 16)
             DoUSBWrite()
         Else
             chkPTT.Text = "Key Up"
-            usboutBuf(0) = &H91
+            usboutBuf(0) = cmd_EnDis_PTT
             usboutBuf(1) = Convert.ToInt32("0", 16)
             DoUSBWrite()
         End If
@@ -423,13 +423,13 @@ ErrHand:    ''An unknown error has occurred
     Private Sub cbFeedThrough_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFeedThrough.CheckedChanged
         If chkFeedThrough.Checked Then
             chkFeedThrough.Text = "Feed Through On"
-            usboutBuf(0) = &H62
+            usboutBuf(0) = cmd_En_FT
             usboutBuf(1) = Convert.ToInt32("1", 16)
             DoUSBWrite()
             DoUSBRead()
         Else
             chkFeedThrough.Text = "Feed Through Off"
-            usboutBuf(0) = &H62
+            usboutBuf(0) = cmd_En_FT
             usboutBuf(1) = Convert.ToInt32("0", 16)
             DoUSBWrite()
             DoUSBRead()
@@ -441,13 +441,13 @@ ErrHand:    ''An unknown error has occurred
     Private Sub cbFeedThrough2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFeedThrough2.CheckedChanged
         If chkFeedThrough2.Checked Then
             chkFeedThrough2.Text = "Feed Through On"
-            usboutBuf(0) = &H62
+            usboutBuf(0) = cmd_En_FT
             usboutBuf(1) = Convert.ToInt32("1", 16)
             DoUSBWrite()
             DoUSBRead()
         Else
             chkFeedThrough2.Text = "Feed Through Off"
-            usboutBuf(0) = &H62
+            usboutBuf(0) = cmd_En_FT
             usboutBuf(1) = Convert.ToInt32("0", 16)
             DoUSBWrite()
             DoUSBRead()
@@ -459,7 +459,7 @@ ErrHand:    ''An unknown error has occurred
     ''' </summary>
     Private Sub rbSetChan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSetChan.Click
         If rbSetChan.Checked Then
-            usboutBuf(0) = &H77
+            usboutBuf(0) = cmd_Set_Chan
             rtbTerminal.Focus()
             rtbTerminal.Select(rtbTerminal.Text.Length, 0)
         End If
@@ -468,12 +468,12 @@ ErrHand:    ''An unknown error has occurred
     Private Sub cbPTT2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPTT2.CheckedChanged
         If chkPTT2.Checked Then
             chkPTT2.Text = "Un-Key"
-            usboutBuf(0) = &H91
+            usboutBuf(0) = cmd_EnDis_PTT
             usboutBuf(1) = Convert.ToInt32("1", 16)
             DoUSBWrite()
         Else
             chkPTT2.Text = "Key Up"
-            usboutBuf(0) = &H91
+            usboutBuf(0) = cmd_EnDis_PTT
             usboutBuf(1) = Convert.ToInt32("0", 16)
             DoUSBWrite()
         End If

@@ -16,7 +16,7 @@ Partial Public Class frmMain
         Common_Globals.EEString = ""
         rtbTerminal.Focus()
         rtbTerminal.Select(rtbTerminal.Text.Length, 0)
-        usboutBuf(0) = CByte(&H98)
+        usboutBuf(0) = cmd_Read_Pots
 
     End Sub
     Private Sub NextPagebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

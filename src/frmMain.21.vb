@@ -568,7 +568,7 @@ Partial Public Class frmMain
         End If
         ' Byte 0 is the action command. It is written after byte 2, just before the buffer is
         ' sent.
-        usboutBuf(0) = &H61   'send action command 0x61 to radio. See PC/PS SPI protocol.pdf
+        usboutBuf(0) = cmd_Play_Msg   'send action command 0x61 to radio. See PC/PS SPI protocol.pdf
         Call DoUSBWrite()
         Call DoUSBRead()
 
@@ -593,7 +593,7 @@ Partial Public Class frmMain
         ElseIf ChanIndex = 4 Then
             usboutBuf(2) = System.Convert.ToInt32("7", 16)
         End If
-        usboutBuf(0) = &H61   'send action command 0x61 to radio. See PC/PS SPI protocol.pdf
+        usboutBuf(0) = cmd_Play_Msg   'send action command 0x61 to radio. See PC/PS SPI protocol.pdf
         Call DoUSBWrite()
         Call DoUSBRead()
 

@@ -14,13 +14,13 @@ Partial Public Class frmMain
         ' usboutBuf is shared, so byte 2 (message slot) and byte 0 must both be set before
         ' DoUSBWrite sends the buffer, and the read only follows the write.
         usboutBuf(2) = Convert.ToInt32("0", 16S)
-        usboutBuf(0) = 97
+        usboutBuf(0) = cmd_Play_Msg
         Call DoUSBWrite()
         Call DoUSBRead()
     End Sub
     Private Sub cmdPlayClosed1_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPlayClosed1_2.Click
         usboutBuf(2) = Convert.ToInt32("1", 16S)
-        usboutBuf(0) = 97
+        usboutBuf(0) = cmd_Play_Msg
         Call DoUSBWrite()
         Call DoUSBRead()
     End Sub

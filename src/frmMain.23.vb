@@ -741,7 +741,7 @@ Partial Public Class frmMain
         usboutBuf(2) = Convert.ToInt32("8", 16)
         ' Byte 0 holds the command and byte 2 selects the voice message: 8 is low battery, 9 is
         ' power fail. Both bytes must be set before DoUSBWrite sends the buffer.
-        usboutBuf(0) = &H61
+        usboutBuf(0) = cmd_Play_Msg
         Call DoUSBWrite()
         ' The read follows every write, so each play request is paired with a reply from the
         ' device.
@@ -755,7 +755,7 @@ Partial Public Class frmMain
         End If
         Me.Refresh()
         usboutBuf(2) = Convert.ToInt32("9", 16)
-        usboutBuf(0) = &H61
+        usboutBuf(0) = cmd_Play_Msg
         Call DoUSBWrite()
         Call DoUSBRead()
     End Sub
@@ -763,7 +763,7 @@ Partial Public Class frmMain
     Private Sub cmdPlayLoBat_2_Click(sender As System.Object, e As System.EventArgs) Handles cmdPlayLoBat_2.Click
         Me.Refresh()
         usboutBuf(2) = Convert.ToInt32("8", 16)
-        usboutBuf(0) = &H61
+        usboutBuf(0) = cmd_Play_Msg
         Call DoUSBWrite()
         Call DoUSBRead()
     End Sub
@@ -771,7 +771,7 @@ Partial Public Class frmMain
     Private Sub cmdPlayPwrFail_2_Click(sender As System.Object, e As System.EventArgs) Handles cmdPlayPwrFail_2.Click
         Me.Refresh()
         usboutBuf(2) = Convert.ToInt32("9", 16)
-        usboutBuf(0) = &H61
+        usboutBuf(0) = cmd_Play_Msg
         Call DoUSBWrite()
         Call DoUSBRead()
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdRecLoBat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRecLoBat.Click
-        usboutBuf(0) = &H60 'Set address
+        usboutBuf(0) = cmd_RCD_Msg
 
         ' The warning does not stop the recording.
         If chkLBFAFB.Checked = False Then
@@ -23,7 +23,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdRecPwrFail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRecPwrFail.Click
-        usboutBuf(0) = &H60 'Set address
+        usboutBuf(0) = cmd_RCD_Msg
 
         If chkEPFAFB.Checked = False Then
             MsgBox("The ""External power fail alarm enable"" must be checked on the main form to enable the message.", vbOKOnly, "Warning")
@@ -39,7 +39,7 @@ Partial Public Class frmMain
     ''' Same as cmdRecLoBat_Click, but without the enable check.
     ''' </summary>
     Private Sub cmdRecLoBat_2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRecLoBat_2.Click
-        usboutBuf(0) = &H60 'Set address
+        usboutBuf(0) = cmd_RCD_Msg
         usboutBuf(2) = Convert.ToInt32("8", 16)
 
         RecMsg.ShowDialog()
@@ -47,7 +47,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdRecPwrFail_2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRecPwrFail_2.Click
-        usboutBuf(0) = &H60 'Set address
+        usboutBuf(0) = cmd_RCD_Msg
         usboutBuf(2) = Convert.ToInt32("9", 16)
 
         RecMsg.ShowDialog()
@@ -106,8 +106,8 @@ Partial Public Class frmMain
                 usboutBuf(2) = Convert.ToInt32("19", 16)
         End Select
 
-        ' Play uses address &H61, while record uses &H60. It is set just before the write.
-        usboutBuf(0) = &H61 'Set address
+        ' Play uses cmd_Play_Msg, while record uses cmd_RCD_Msg. It is set just before the write.
+        usboutBuf(0) = cmd_Play_Msg
 
         ' The write goes out before the read.
         DoUSBWrite()
@@ -122,7 +122,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub cmdRecLoc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRecLoc1.Click, cmdRecLoc10.Click, cmdRecLoc11.Click, cmdRecLoc12.Click, cmdRecLoc13.Click, cmdRecLoc14.Click, cmdRecLoc15.Click, cmdRecLoc2.Click, cmdRecLoc3.Click, cmdRecLoc4.Click, cmdRecLoc5.Click, cmdRecLoc6.Click, cmdRecLoc7.Click, cmdRecLoc8.Click, cmdRecLoc9.Click, cmdRecCleared.Click
 
-        usboutBuf(0) = &H60 'Set address
+        usboutBuf(0) = cmd_RCD_Msg
 
         If chkEnLocMsg.Checked = False Then
             MsgBox("The ""Play Location Message"" must be checked on the main form to enable the message.", vbOKOnly, "Warning")

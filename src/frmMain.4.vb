@@ -338,7 +338,7 @@ Partial Public Class frmMain
                             Srec_image = My.Computer.FileSystem.ReadAllBytes(FileName)
                         ElseIf ProgFile = "RADIOTYPE=RQA151_451" And ExpandedModel = True Then
                             Srec_image = My.Computer.FileSystem.ReadAllBytes(FileName)
-                            usboutBuf(0) = 4                   'reset the radio to bootloader mode'
+                            usboutBuf(0) = cmd_Upgrade_Firm                   'reset the radio to bootloader mode'
                             DoUSBWrite()
                         Else
                             MsgBox("Cannot Upgrade Firmware!,wrong radio type or older hardware version", MsgBoxStyle.Critical, "Cannot Upgrade Firmware!")
@@ -679,7 +679,7 @@ Partial Public Class frmMain
         Dim j As Integer
 
         Array.Clear(usboutBuf, 0, 8)
-        usboutBuf(0) = &H3
+        usboutBuf(0) = cmd_Rd_EE
 
         For i = 1 To 4
             ' Mid takes one character per pass, so "0034" becomes bytes 0, 0, 3 and 4, one hex
@@ -698,7 +698,7 @@ Partial Public Class frmMain
         RawTxString = RawTxString & formattedHex(usbinBuf(1), 2)
 
         Array.Clear(usboutBuf, 0, 8)
-        usboutBuf(0) = &H3
+        usboutBuf(0) = cmd_Rd_EE
 
         For j = 1 To 4
             usboutBuf(j) = Convert.ToInt32(Mid("005A", j, 1), 16)   'rx frequency
@@ -718,7 +718,7 @@ Partial Public Class frmMain
         If RawTxString <> RawRxString Then
 
             'do the big nibble
-            usboutBuf(0) = &H2
+            usboutBuf(0) = cmd_Wrt_EE
             SendChar(52, Mid(RawRxString, 1, 2))
 
             DoUSBRead()

@@ -174,11 +174,11 @@ Partial Public Class frmMain
             If firstLine = "RADIOTYPE=RQT151_451" And fwrev < 32.5 Then
                 Srec_image = My.Computer.FileSystem.ReadAllBytes(FileName)
                 ' Command 4 is sent only once Srec_image holds the whole file.
-                usboutBuf(0) = &H4
+                usboutBuf(0) = cmd_Upgrade_Firm
                 DoUSBWrite()
             ElseIf firstLine = "RADIOTYPE=RQA151_451" And fwrev >= 32.5 Then
                 Srec_image = My.Computer.FileSystem.ReadAllBytes(FileName)
-                usboutBuf(0) = &H4
+                usboutBuf(0) = cmd_Upgrade_Firm
                 DoUSBWrite()
             Else
                 MsgBox("Cannot Upgrade Firmware!,wrong radio type or older hardware version", MsgBoxStyle.Critical, "Cannot Upgrade Firmware!")
@@ -418,7 +418,7 @@ Partial Public Class frmMain
         rtbTerminal.Select(rtbTerminal.Text.Length, 0)
         ' This only selects the command byte; the write is sent from rtbTerminal_KeyPress as
         ' digits arrive. An address of -1 means none has been entered yet.
-        usboutBuf(0) = &H2
+        usboutBuf(0) = cmd_Wrt_EE
     End Sub
 
     Private Sub rbReadEE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbReadEE.Click
@@ -428,7 +428,7 @@ Partial Public Class frmMain
         rtbTerminal.Select(rtbTerminal.Text.Length, 0)
         ' This only selects the command byte; each read is sent from rtbTerminal_KeyPress once
         ' four address digits are typed.
-        usboutBuf(0) = &H3
+        usboutBuf(0) = cmd_Rd_EE
     End Sub
 
     Private Sub rbFirmVer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFirmVer.Click
@@ -442,7 +442,7 @@ Partial Public Class frmMain
 
     Public Sub Read_FWVer()
         Dim low_byte_str As String
-        usboutBuf(0) = &H6
+        usboutBuf(0) = cmd_Rd_Firm
         DoUSBWrite()
         DoUSBRead()
         ' Command 6 returns the version in two bytes. The high byte's hex digits are read as a
@@ -467,7 +467,7 @@ Partial Public Class frmMain
 
     Public Sub Read_Model()
 
-        usboutBuf(0) = &H7
+        usboutBuf(0) = cmd_Rd_Model
         DoUSBWrite()
         DoUSBRead()
         ' Command 7 returns the model in the first reply byte.
@@ -478,7 +478,7 @@ Partial Public Class frmMain
         Dim k As Integer
         Dim addr_str As String
         If rbDumpEE.Checked Then
-            usboutBuf(0) = &H47
+            usboutBuf(0) = cmd_Dmp_EE_Term
             address = 0
             EEString = ""
             ' 128 requests of 8 bytes cover 1024 bytes, addresses 0000 to 03F8. Each address goes
@@ -540,7 +540,7 @@ Partial Public Class frmMain
                     ' Same one-nibble-per-byte address layout as the dump.
                     usboutBuf(k) = Convert.ToInt32(Mid(EEString, k, 1), 16)
                 Next
-                usboutBuf(0) = &H3
+                usboutBuf(0) = cmd_Rd_EE
                 DoUSBWrite()
                 DoUSBRead()
                 rtbTerminal.Text = rtbTerminal.Text & e.KeyChar & "   " & formattedHex(usbinBuf(0), 2) & formattedHex(usbinBuf(1), 2) & Chr(13)
@@ -557,7 +557,7 @@ Partial Public Class frmMain
             If Len(EEString) = 4 Then
                 address = Convert.ToInt32(Mid(EEString, 1, 4), 16)
             ElseIf Len(EEString) >= 6 And Len(EEString) Mod 2 = 0 Then
-                usboutBuf(0) = &H2
+                usboutBuf(0) = cmd_Wrt_EE
                 SendChar(address, EEString)
                 DoUSBRead()
                 address = address + 1
