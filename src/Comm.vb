@@ -1200,7 +1200,7 @@ ExitPoint2:
         OKtoWriteHere = True
 
         Select Case mem_map_id
-            Case 50
+            Case RQTV3201
                 Select Case addr
                     ' These ranges are never written under map 50. They cover 52-77 after the four
                     ' input blocks, the serial and frequency words at 80-91, the bytes at 132-133,

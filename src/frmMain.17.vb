@@ -88,7 +88,7 @@ Partial Public Class frmMain
         ' Items after index 51 are nonstandard codes whose last three characters are read as
         ' octal. An item ending in "123" gives 83, and 32768 + 83 = 32851, stored as byte 2 = 128
         ' and byte 3 = 83, with bit 7 of byte 2 marking the code nonstandard.
-        If j > 51 Then 'True Nonstandard frq
+        If j > LAST_CTCSS_QC_CODE Then 'True Nonstandard frq
             Dim ssc As String = CType(Convert.ToInt32(Trim(Microsoft.VisualBasic.Strings.Right(CStr(cmbTxScc1.SelectedItem), 3)), 8), String)
             j = CInt(32768 + CLng(ssc))
             RadioData.ChanStruct(k, 2) = ((Fix(j / 256)) And 255)

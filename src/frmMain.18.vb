@@ -25,7 +25,7 @@ Partial Public Class frmMain
 
         RadioData.ChanStruct(4, 2) = 0
         Dim val As Long = cmbTxSccPwr.SelectedIndex
-        If val > 51 Then 'if it's more than 51, use upper half; otherwise use vice-versa
+        If val > LAST_CTCSS_QC_CODE Then 'if it's more than 51, use upper half; otherwise use vice-versa
             ' Above index 51, the last three characters of the item text are read as octal.
             ' Setting bit 15 (32768) marks this kind of code. For example, "023" gives 19 + 32768,
             ' stored as bytes 128 and 19.

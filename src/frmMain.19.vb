@@ -47,7 +47,7 @@ Partial Public Class frmMain
         RadioData.ChanStruct(Buf, 2) = 0
         Dim lngScc As Long
         lngScc = cmbTxScc1_2.SelectedIndex
-        If lngScc > 51 Then
+        If lngScc > LAST_CTCSS_QC_CODE Then
             ' Indexes above 51 carry an octal code in the last three characters of the item text.
             ' For example, "023" is octal 19, which gives &H8013, so byte 2 = &H80 and byte 3 =
             ' &H13.
@@ -274,7 +274,7 @@ Partial Public Class frmMain
             ' value. This channel never gets the alert or polarity flags.
             If lngScc < 0 Then
             Else
-                If lngScc > 51 Then
+                If lngScc > LAST_CTCSS_QC_CODE Then
                     strX = CStr(Convert.ToInt32(Trim(VB.Right(cmbTxScc1_3.SelectedItem, 3)), 8))
                     lngScc = CInt(&H8000 + CLng(strX))
                     RadioData.ChanStruct(Buf, 2) = (Fix(lngScc / 256)) And &HFF

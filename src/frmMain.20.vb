@@ -114,7 +114,7 @@ Partial Public Class frmMain
 
         ' The polarity box only applies above index 51. Lower choices also clear it so no checked
         ' state is left behind.
-        If (cmbTxScc1.SelectedIndex > 51) Then
+        If (cmbTxScc1.SelectedIndex > LAST_CTCSS_QC_CODE) Then
             chkQCEncodePol1.Enabled = True
         Else
             chkQCEncodePol1.Checked = False
@@ -126,7 +126,7 @@ Partial Public Class frmMain
     Private Sub cmbTxSccPwr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTxSccPwr.SelectedIndexChanged
         ' Same rule as input 1: above index 51 enables polarity, otherwise it is cleared and
         ' disabled.
-        If (cmbTxSccPwr.SelectedIndex > 51) Then
+        If (cmbTxSccPwr.SelectedIndex > LAST_CTCSS_QC_CODE) Then
             chkQCEncodePolPwr.Enabled = True
         Else
             chkQCEncodePolPwr.Checked = False
