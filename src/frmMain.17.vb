@@ -89,8 +89,7 @@ Partial Public Class frmMain
         ' octal. An item ending in "123" gives 83, and 32768 + 83 = 32851, stored as byte 2 = 128
         ' and byte 3 = 83, with bit 7 of byte 2 marking the code nonstandard.
         If j > LAST_CTCSS_QC_CODE Then 'True Nonstandard frq
-            Dim ssc As String = CType(Convert.ToInt32(Trim(Microsoft.VisualBasic.Strings.Right(CStr(cmbTxScc1.SelectedItem), 3)), 8), String)
-            j = CInt(32768 + CLng(ssc))
+            j = 32768 + Convert.ToInt32(Trim(Microsoft.VisualBasic.Strings.Right(CStr(cmbTxScc1.SelectedItem), 3)), 8)
             RadioData.ChanStruct(k, 2) = ((Fix(j / 256)) And 255)
             RadioData.ChanStruct(k, 3) = j And 255
         Else
@@ -364,7 +363,7 @@ Partial Public Class frmMain
             ElseIf rtbSelcall_1op.TextLength >= 3 Then
                 RadioData.IDCodeTable.IDCodeLen(k, 0) = rtbSelcall_1op.TextLength
                 'Letters not in dtmf are not allowed but might be entered.
-                RadioData.IDCodeTable.IDCodeData(k, 1) = CByte(CStr(Mid(rtbSelcall_1op.Text, 1, 1)))
+                RadioData.IDCodeTable.IDCodeData(k, 1) = CByte(Mid(rtbSelcall_1op.Text, 1, 1))
                 For col = 2 To rtbSelcall_1op.TextLength
                     ' A digit equal to the one before it is stored as 14 instead of itself, and
                     ' the digit after that marker is written as it stands without being compared
@@ -398,7 +397,7 @@ Partial Public Class frmMain
                 RadioData.IDCodeTable.IDCodeLen(k, 1) = rtbSelcall_1cl.TextLength
 
                 'Letters not in dtmf are not allowed but might be entered.
-                RadioData.IDCodeTable.IDCodeData(k, 8) = CByte(CStr(Mid(rtbSelcall_1cl.Text, 1, 1)))
+                RadioData.IDCodeTable.IDCodeData(k, 8) = CByte(Mid(rtbSelcall_1cl.Text, 1, 1))
                 'User may enter two or more letters not found on the DTMF key pad so an exception has to be made.
                 For row = 2 To rtbSelcall_1cl.TextLength
                     ' The closed ID uses the same repeat rule as the open ID, with column row + 7,

@@ -29,8 +29,7 @@ Partial Public Class frmMain
             ' Above index 51, the last three characters of the item text are read as octal.
             ' Setting bit 15 (32768) marks this kind of code. For example, "023" gives 19 + 32768,
             ' stored as bytes 128 and 19.
-            Dim octString As String = Convert.ToInt32(Trim(Microsoft.VisualBasic.Right(CStr(cmbTxSccPwr.SelectedItem), 3)), 8)
-            val = CInt(32768 + CLng(octString))
+            val = 32768 + Convert.ToInt32(Trim(Microsoft.VisualBasic.Right(CStr(cmbTxSccPwr.SelectedItem), 3)), 8)
 
             RadioData.ChanStruct(4, 2) = Fix(val / 256) And 255
             RadioData.ChanStruct(4, 3) = val And 255 ' last 8 bits
@@ -60,7 +59,7 @@ Partial Public Class frmMain
                 Return False
             End If
 
-            RadioData.DTMFCodeTable.DTMFLen(4, 0) = CInt(rtbDTMF_Power.TextLength)
+            RadioData.DTMFCodeTable.DTMFLen(4, 0) = rtbDTMF_Power.TextLength
             For i = 1 To rtbDTMF_Power.TextLength
                 ' Each key is stored as its position in this list minus 1, so '0' is 0, '*' is 10,
                 ' '#' is 11 and 'D' is 15. A character not in the list is stored as -1.
@@ -82,7 +81,7 @@ Partial Public Class frmMain
                 Return False
             End If
 
-            RadioData.IDCodeTable.IDCodeLen(4, 0) = CInt(rtbSelcall_Power.TextLength)
+            RadioData.IDCodeTable.IDCodeLen(4, 0) = rtbSelcall_Power.TextLength
             RadioData.IDCodeTable.IDCodeData(4, 1) = CType(Mid(rtbSelcall_Power.Text, 1, 1), Byte)
             Dim j As Integer = 2
             While j <= rtbSelcall_Power.TextLength

@@ -19,7 +19,6 @@ Partial Public Class frmMain
 
         ''First Channel (General System Data)
         ChanIndex = 1
-        Dim strX As String
 
         Dim Buf As Byte
         ' Channel numbers are 1-based and the table rows are 0-based, so channel 1 is row 0.
@@ -51,8 +50,7 @@ Partial Public Class frmMain
             ' Indexes above 51 carry an octal code in the last three characters of the item text.
             ' For example, "023" is octal 19, which gives &H8013, so byte 2 = &H80 and byte 3 =
             ' &H13.
-            strX = CStr(Convert.ToInt32(Trim(VB.Right(cmbTxScc1_2.SelectedItem, 3)), 8))
-            lngScc = CInt(&H8000 + CLng(strX))
+            lngScc = &H8000 + Convert.ToInt32(Trim(VB.Right(cmbTxScc1_2.SelectedItem, 3)), 8)
             RadioData.ChanStruct(Buf, 2) = (Fix(lngScc / 256)) And &HFF
             RadioData.ChanStruct(Buf, 3) = lngScc And &HFF
         Else
@@ -275,8 +273,7 @@ Partial Public Class frmMain
             If lngScc < 0 Then
             Else
                 If lngScc > LAST_CTCSS_QC_CODE Then
-                    strX = CStr(Convert.ToInt32(Trim(VB.Right(cmbTxScc1_3.SelectedItem, 3)), 8))
-                    lngScc = CInt(&H8000 + CLng(strX))
+                    lngScc = &H8000 + Convert.ToInt32(Trim(VB.Right(cmbTxScc1_3.SelectedItem, 3)), 8)
                     RadioData.ChanStruct(Buf, 2) = (Fix(lngScc / 256)) And &HFF
                     RadioData.ChanStruct(Buf, 3) = lngScc And &HFF
                 Else
