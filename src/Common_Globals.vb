@@ -278,7 +278,7 @@ Module Common_Globals
     Public Const RQT151_M_PS As Integer = 32
     Public Const RQT151_M_PS_I As Integer = 32
     Public Const RQT151_M_PS_RTYPE As Integer = RQT151_451
-    Public Const RQT151_M_PS_MODEL As Integer = 16   'RQA or RQT With PS_Recvr
+    Public Const RQT151_M_PS_MODEL As Integer = &H70   'RQA or RQT With PS_Recvr
     ' CE Canada Models
     Public Const RQT151_CA_STR As String = "RQT-151-CANADA      VHF Quick Talk"
     Public Const RQT151_CA_FWREV As Double = 32.01
@@ -389,7 +389,7 @@ Module Common_Globals
     Public Const RQT152_M_PS As Integer = 33
     Public Const RQT152_M_PS_I As Integer = 33
     Public Const RQT152_M_PS_RTYPE As Integer = RQT151_451
-    Public Const RQT152_M_PS_MODEL As Integer = &H70   'RQA or RQT With PS_Recvr
+    Public Const RQT152_M_PS_MODEL As Integer = &H74   'RQA or RQT With PS_Recvr
     ' CE Canada Models
     '  Quick Talk
     Public Const RQT152_CA_STR As String = "RQT-152-CANADA      VHF Quick Talk"
@@ -548,7 +548,7 @@ Module Common_Globals
     Public Const RQT452_PS As Integer = 47
     Public Const RQT452_PS_I As Integer = 47
     Public Const RQT452_PS_RTYPE As Integer = RQT151_451
-    Public Const RQT452_PS_MODEL As Integer = 17   'RQA or RQT With PS_Recvr
+    Public Const RQT452_PS_MODEL As Integer = 21   'RQA or RQT With PS_Recvr
     ' CE Canada Models
     '  Quick Talk
     Public Const RQT452_CA_STR As String = "RQT-452-CANADA      UHF Quick Talk"

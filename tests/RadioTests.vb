@@ -11,6 +11,15 @@ Public Class RadioTests
     End Sub
 
     <Fact>
+    Public Sub EachModelIsIdentifiedByItsOwnModelInfo()
+        Program()
+        For slot As Integer = 0 To RadioListSize
+            Dim entry As RadioListItemType = RadioList(slot)
+            Assert.Equal(entry.Name, OnUi(Function() If(SearchBy_Radio_Info(entry.fwrev, entry.RadioType, entry.ModelInfo), RadioList(SearchResult).Name, "")))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EditedSettingsAreProgrammedIntoTheRadio()
         Dim main As frmMain = Program()
         ReadTheRadio()
